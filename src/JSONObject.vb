@@ -15,6 +15,7 @@ End Class
 
 Public Class Prodotto
     Public Property NOME_PRODOTTO As String
+    Public Property TIPOLOGIA As String
     Public Property PREZZO As String
     Public Property NOTE As String
     Public Property PUNTI As String

@@ -9,6 +9,16 @@ Partial Public Class cal_mensile
         AddHandler Me.Load, AddressOf cal_mensile_Load
     End Sub
 
+    Private Sub cal_mensile_Load(sender As Object, e As EventArgs)
+        currentDate = Date.Today
+        ' Una colonna per ogni giorno del mese corrente: AggiornaCalendario ne imposta solo le intestazioni
+        For day As Integer = 1 To Date.DaysInMonth(currentDate.Year, currentDate.Month)
+            DataGridView1.Columns.Add("Giorno" & day, day.ToString())
+        Next
+        AggiornaCalendario()
+        CaricaAppuntamenti()
+    End Sub
+
     Private Sub AggiornaCalendario()
         ' Pulisci le righe e aggiorna le intestazioni delle colonne con i giorni del mese corrente
         DataGridView1.Rows.Clear()

@@ -99,11 +99,11 @@ Public Class cal_settimanale
         ' Leggi e deserializza il file JSON
         Dim json As String = File.ReadAllText(filePath)
         Dim serializer As New JavaScriptSerializer()
-        Dim cabineList As List(Of Cabin) = serializer.Deserialize(Of List(Of Cabin))(json)
+        Dim cabineList As List(Of Cabina) = serializer.Deserialize(Of List(Of Cabina))(json)
 
         ' Popola la ComboBox
         ComboBoxCabin.Items.Clear()
-        For Each cabina As Cabin In cabineList
+        For Each cabina As Cabina In cabineList
             ComboBoxCabin.Items.Add(cabina.NOME)
         Next
     End Sub

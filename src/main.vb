@@ -43,7 +43,7 @@ Public Class main
     End Sub
 
     Private Sub IncassiMeseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IncassiMeseToolStripMenuItem.Click
-        incassi_Mese.Show()
+        incassi_Mese_Prodotti.Show()
     End Sub
 
     Private Sub RegistrazioneVenditaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RegistrazioneVenditaToolStripMenuItem.Click

@@ -55,6 +55,28 @@ Namespace My
                 Me("apikey") = value
             End Set
         End Property
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property mailaddress() As String
+            Get
+                Return CType(Me("mailaddress"),String)
+            End Get
+            Set
+                Me("mailaddress") = value
+            End Set
+        End Property
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property malpassword() As String
+            Get
+                Return CType(Me("malpassword"),String)
+            End Get
+            Set
+                Me("malpassword") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

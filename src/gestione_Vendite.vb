@@ -1,0 +1,3 @@
+Public Class gestione_Vendite
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class gestione_clienti
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class setup
+    Inherits System.Windows.Forms.Form
+End Class
