@@ -225,6 +225,10 @@ Public Class cal_settimanale
         End If
     End Sub
 
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        SalvaAppuntamenti()
+    End Sub
+
     ''' <summary>
     ''' Overwrites appuntamenti.json. Errors are only shown, not passed on, so callers go on to show
     ''' their own success message.

@@ -133,6 +133,10 @@ Public Class gestione_Operatori
         MessageBox.Show("Operatore aggiornato con successo.")
     End Sub
 
+    Private Sub btnSalvaOperatori_Click(sender As System.Object, e As System.EventArgs) Handles btnSalvaOperatori.Click
+        SalvaOperatori()
+    End Sub
+
     ''' <summary>
     ''' Re-indents single-line JSON by 4 spaces per bracket level and copies string contents
     ''' unchanged, so {"a":1,"b":[2]} becomes "{", "    "a":1,", "    "b":[", "        2", "    ]",

@@ -132,6 +132,10 @@ Public Class gestione_Pacchetti
         MessageBox.Show("Pacchetto aggiornato con successo.")
     End Sub
 
+    Private Sub btnSalvaPacchetti_Click(sender As System.Object, e As System.EventArgs) Handles btnSalvaPacchetti.Click
+        SalvaPacchetti()
+    End Sub
+
     Private Function FormatJson(json As String) As String
         Dim sb As New StringBuilder()
         Dim indent As Integer = 0

@@ -142,6 +142,10 @@ Public Class gestione_Prodotti
         ClearTextBoxes()
         MessageBox.Show("Prodotto aggiornato con successo.")
     End Sub
+
+    Private Sub btnSalvaTrattamenti_Click(sender As System.Object, e As System.EventArgs) Handles btnSalvaTrattamenti.Click
+        SalvaProdotti()
+    End Sub
     Private Sub SalvaProdotti()
         Dim jsonFilePath As String = IO.Path.Combine(Application.StartupPath, "products.json")
         Try
@@ -222,9 +226,8 @@ Public Class gestione_Prodotti
 
         ' Esporta i dati delle righe
         For rowIndex As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' The upper bound is Columns.Count - 2, so data rows cover every column but the last,
-            ' while the header loop above writes all of them.
-            For colIndex As Integer = 0 To DataGridView1.Columns.Count - 2
+            ' Like the header loop above, the data rows cover every column, PUNTI included.
+            For colIndex As Integer = 0 To DataGridView1.Columns.Count - 1
                 excelWorksheet.Cells(rowIndex + 2, colIndex + 1) = DataGridView1.Rows(rowIndex).Cells(colIndex).Value
             Next
         Next

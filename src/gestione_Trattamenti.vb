@@ -115,6 +115,10 @@ Public Class gestione_Trattamenti
         MessageBox.Show("Trattamento aggiornato con successo.")
     End Sub
 
+    Private Sub btnSalvaTrattamenti_Click(sender As System.Object, e As System.EventArgs) Handles btnSalvaTrattamenti.Click
+        SalvaTrattamenti()
+    End Sub
+
 
     ''' <summary>
     ''' Re-indents the compact serializer output with 4 spaces per nesting level. For example,

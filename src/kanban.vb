@@ -482,7 +482,7 @@ Public Class kanban
         TextBox1.Text = ""
     End Sub
 
-    Private Sub ListBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ListBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDown
 
         If e.Button = MouseButtons.Right Then
             Dim index As Integer = ListBox1.IndexFromPoint(e.Location)

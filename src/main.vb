@@ -122,6 +122,9 @@ Public Class main
                     If DateTime.TryParse(cliente.DATA_NASCITA, birthDate) Then
                         ' Set the birth date to the current year to compare only the month and day
                         Dim thisYearBirthDate As DateTime = birthDate.Date.AddYears(currentDate.Year - birthDate.Year)
+                        ' A birthday already past this year falls next year, so late in December
+                        ' the first days of January are in the window too.
+                        If thisYearBirthDate < currentDate Then thisYearBirthDate = thisYearBirthDate.AddYears(1)
 
                         ' Both bounds carry the time of day and both are inclusive. Run at 12:00
                         ' on 10 March, the window is 10 March 12:00 to 17 March 12:00.
