@@ -117,7 +117,7 @@ Partial Public Class cal_mensile
     Public Function GetColorForStatus(stato As String) As Color
         ' Status matching ignores case.
         Select Case stato.ToLower()
-            Case "completato"
+            Case "completato", "terminato"
                 Return Color.LightGreen
             Case "in sospeso"
                 Return Color.Yellow

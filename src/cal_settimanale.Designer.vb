@@ -97,7 +97,7 @@ Partial Class cal_settimanale
         '
         Me.ComboBoxHours.Font = New System.Drawing.Font("Candara Light", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboBoxHours.FormattingEnabled = True
-        Me.ComboBoxHours.Items.AddRange(New Object() {"9:00", "9:30", "10:00", "10:30", "11:00", "11:30", "12:00", "12:30", "13:00", "13:30", "14:00", "14:30", "15:00", "15:30", "16:00", "16:30", "17:00", "17:30", "18:00", "18:30"})
+        Me.ComboBoxHours.Items.AddRange(New Object() {"9:00", "9:30", "10:00", "10:30", "11:00", "11:30", "12:00", "12:30", "13:00", "13:30", "14:00", "14:30", "15:00", "15:30", "16:00", "16:30", "17:00", "17:30", "18:00"})
         Me.ComboBoxHours.Location = New System.Drawing.Point(6, 47)
         Me.ComboBoxHours.Name = "ComboBoxHours"
         Me.ComboBoxHours.Size = New System.Drawing.Size(85, 26)

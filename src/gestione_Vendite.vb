@@ -52,6 +52,7 @@ Public Class gestione_Vendite
     Private Sub ComboBoxTrattamento_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxTrattamento.SelectedIndexChanged
         If ComboBoxTrattamento.SelectedIndex >= 0 Then
             Dim t As Trattamento = trattamentiList(ComboBoxTrattamento.SelectedIndex)
+            ComboBoxPacchetto.SelectedIndex = -1
             TextTotale.Text = t.PREZZO
             TextPunti.Text = t.PUNTI
         End If
@@ -60,6 +61,7 @@ Public Class gestione_Vendite
     Private Sub ComboBoxPacchetto_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxPacchetto.SelectedIndexChanged
         If ComboBoxPacchetto.SelectedIndex >= 0 Then
             Dim p As Pacchetto = pacchettiList(ComboBoxPacchetto.SelectedIndex)
+            ComboBoxTrattamento.SelectedIndex = -1
             TextTotale.Text = p.PREZZO
             TextPunti.Text = p.PUNTI
         End If

@@ -53,10 +53,13 @@ Public Class AgendaTests
                        c.TextBoxSearch.Text = "Mario Verdi"
                        c.Button3.PerformClick()
                        Assert.Equal("mario verdi", c.ComboBoxClient.SelectedItem)
-                       Scegli(c, 0, 0)
+                       Scegli(c, 0, c.ComboBoxHours.Items.Count - 1)
                        Dialoghi(Sub() c.btnAggiungiAppuntamento.PerformClick())
                        Assert.Contains("Cliente: mario verdi", Appuntamenti().Last().Dettagli)
-                       c.DataGridView1.CurrentCell = c.DataGridView1.Rows(0).Cells(0)
+                       Assert.Equal("18:00", Appuntamenti().Last().Ora)
+                       Dim ultima = c.DataGridView1.Rows.Cast(Of DataGridViewRow)().Last(Function(r) Not r.IsNewRow)
+                       Assert.Contains("Cliente: mario verdi", CStr(ultima.Cells(0).Value))
+                       c.DataGridView1.CurrentCell = ultima.Cells(0)
                        Assert.Contains("Appuntamento cancellato.", Dialoghi(Sub() c.btnCancellaAppuntamento.PerformClick()))
                        Assert.Equal("10:30", Appuntamenti().Single().Ora)
 
@@ -119,7 +122,7 @@ Public Class AgendaTests
     End Sub
 
     ' Job 14: la vista mensile mostra gli appuntamenti del mese corrente (colonna = giorno, riga = ora)
-    ' col colore dello stato, e non quelli di altri mesi.
+    ' col colore dello stato (terminato, come lo scrive la vista settimanale, è completato), e non quelli di altri mesi.
     <Fact>
     Public Sub AgendaMensile()
         Dim primo As New Date(Date.Today.Year, Date.Today.Month, 1)
@@ -127,12 +130,13 @@ Public Class AgendaTests
         Esegui(Sub()
                    Try
                        ScriviDati("appuntamenti.json", "[" & String.Join(",", Voce(primo, "9:30", "completato"), Voce(primo.AddDays(1), "11:00", "attivo"),
-                           Voce(primo.AddDays(14), "10:00", "Cancellato"), Voce(ultimo, "18:00", "in sospeso"),
+                           Voce(primo.AddDays(14), "10:00", "Cancellato"), Voce(ultimo, "18:00", "in sospeso"), Voce(primo.AddDays(2), "12:00", "terminato"),
                            Voce(primo.AddMonths(1), "9:00", "attivo"), Voce(primo.AddMonths(-1), "9:00", "attivo")) & "]")
                        prisaRex.My.MyProject.Forms.main.AToolStripMenuItem.PerformClick()
                        Dim g = prisaRex.My.MyProject.Forms.cal_mensile.DataGridView1
                        For Each atteso In {Tuple.Create(1, 0, "completato", Color.LightGreen), Tuple.Create(4, 1, "attivo", Color.Plum),
-                                           Tuple.Create(2, 14, "Cancellato", Color.LightCoral), Tuple.Create(18, ultimo.Day - 1, "in sospeso", Color.Yellow)}
+                                           Tuple.Create(2, 14, "Cancellato", Color.LightCoral), Tuple.Create(18, ultimo.Day - 1, "in sospeso", Color.Yellow),
+                                           Tuple.Create(6, 2, "terminato", Color.LightGreen)}
                            Dim cella = g.Rows(atteso.Item1).Cells(atteso.Item2)
                            Assert.Equal(atteso.Item3, cella.Value)
                            Assert.Equal(atteso.Item4, cella.Style.BackColor)

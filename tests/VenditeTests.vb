@@ -48,7 +48,6 @@ Public Class VenditeTests
                        Assert.Equal({"12,50", "5"}, {f.TextTotale.Text, f.TextPunti.Text})
                        f.TextMetodo.Text = "Contanti"
                        Assert.Equal({"Vendita registrata con successo."}, Dialoghi(Sub() f.btnRegistra.PerformClick()))
-                       f.ComboBoxTrattamento.SelectedIndex = -1
                        f.ComboBoxPacchetto.SelectedIndex = 0
                        Assert.Equal({"100,00", "20"}, {f.TextTotale.Text, f.TextPunti.Text})
                        f.TextMetodo.Text = "Carta"
