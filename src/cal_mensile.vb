@@ -86,8 +86,8 @@ Partial Public Class cal_mensile
 
         ' Filtra gli appuntamenti per mese e anno
         For Each appuntamento As Appuntamento In appuntamentiList
-            ' DateTime.Parse follows the current culture's date format.
-            Dim dataAppuntamento As DateTime = DateTime.Parse(appuntamento.Data)
+            ' Read back in the dd/MM/yyyy form that the weekly view writes.
+            Dim dataAppuntamento As DateTime = DateTime.ParseExact(appuntamento.Data, "dd/MM/yyyy", Nothing)
 
             ' Verifica se l'appuntamento è all'interno del mese corrente
             If dataAppuntamento.Date >= firstDayOfMonth.Date AndAlso dataAppuntamento.Date <= lastDayOfMonth.Date Then

@@ -186,6 +186,10 @@ Public Class cal_settimanale
     Private Sub btnAggiungiAppuntamento_Click(sender As Object, e As EventArgs) Handles btnAggiungiAppuntamento.Click
         ' Needs a selection in the client, treatment, operator and cabin boxes, since ToString is
         ' called on each SelectedItem.
+        If ComboBoxClient.SelectedItem Is Nothing OrElse ComboBoxTreatment.SelectedItem Is Nothing OrElse ComboBoxOperator.SelectedItem Is Nothing OrElse ComboBoxCabin.SelectedItem Is Nothing Then
+            MessageBox.Show("Seleziona cliente, trattamento, operatrice e cabina.")
+            Return
+        End If
         Dim appuntamento As String = "Cliente: " & ComboBoxClient.SelectedItem.ToString() & vbCrLf &
                                  "Trattamento: " & ComboBoxTreatment.SelectedItem.ToString() & vbCrLf &
                                  "Operatrice: " & ComboBoxOperator.SelectedItem.ToString() & vbCrLf &
@@ -278,7 +282,8 @@ Public Class cal_settimanale
         Dim endDate As DateTime = currentDate.AddDays(6)
 
         For Each appuntamento As Appuntamento In appuntamentiList
-            Dim appuntamentoData As DateTime = DateTime.Parse(appuntamento.Data)
+            ' Read back in the dd/MM/yyyy form that btnAggiungiAppuntamento_Click writes.
+            Dim appuntamentoData As DateTime = DateTime.ParseExact(appuntamento.Data, "dd/MM/yyyy", Nothing)
 
             ' Controlla se l'appuntamento cade nella settimana attuale
             If appuntamentoData.Date >= startDate.Date And appuntamentoData.Date <= endDate.Date Then
@@ -426,16 +431,22 @@ Public Class cal_settimanale
         appuntamentiList = serializer.Deserialize(Of List(Of Appuntamento))(jsonString)
 
         ' Trova e sostituisci l'appuntamento con lo stato terminato
+        Dim trovato As Boolean = False
         For Each appuntamento As Appuntamento In appuntamentiList
             If appuntamento.Data = data.ToString("dd/MM/yyyy") AndAlso appuntamento.Ora = ora Then
                 appuntamento.stato = "terminato"
+                trovato = True
                 Exit For
             End If
         Next
 
-        ' Salva gli appuntamenti aggiornati nel file JSON
-        SalvaAppuntamenti()
-        MessageBox.Show("Appuntamento terminato con successo.")
+        If trovato Then
+            ' Salva gli appuntamenti aggiornati nel file JSON
+            SalvaAppuntamenti()
+            MessageBox.Show("Appuntamento terminato con successo.")
+        Else
+            MessageBox.Show("Nessun appuntamento trovato per questa data e ora.")
+        End If
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click

@@ -76,15 +76,16 @@ Public Class chatbot
     End Sub
 
     ''' <summary>
-    ''' The key is read from the saved setting, not from TextBox3, so a new key takes effect only
-    ''' after Button2 saves it.
+    ''' The key is the one in TextBox3, which the callers put in sApiKey, so a key typed and not
+    ''' yet saved with Button2 is used too.
     ''' </summary>
     Public Function SendMsg(ByVal sQuestion As String) As String
         Dim strResponse As String
         Dim strRequest As String
 
-        ' The user turn is recorded before the call, so after a failure it stays in the history
-        ' without a reply and is resent next time.
+        ' The user turn is recorded before the call. A turn left without a reply by a failed call
+        ' is dropped first, so it is not resent.
+        If chatHistory.Count > 0 AndAlso chatHistory.Last()("role") = "user" Then chatHistory.RemoveAt(chatHistory.Count - 1)
         chatHistory.Add(New Dictionary(Of String, String) From {
             {"role", "user"},
             {"content", sQuestion}
@@ -97,7 +98,7 @@ Public Class chatbot
         Dim Http As System.Net.HttpWebRequest = DirectCast(WebRequest.Create(strUrl), HttpWebRequest)
         Http.Method = "POST"
         Http.ContentType = "application/json"
-        Http.Headers.Add("Authorization", "Bearer " & My.Settings.apikey)
+        Http.Headers.Add("Authorization", "Bearer " & sApiKey)
 
         strRequest = BuildRequestBody()
 
@@ -111,6 +112,8 @@ Public Class chatbot
         Dim Response As System.Net.HttpWebResponse = DirectCast(Http.GetResponse(), HttpWebResponse)
         Dim Reader As New StreamReader(Response.GetResponseStream())
         Dim responseText As String = Reader.ReadToEnd()
+        Reader.Close()
+        Response.Close()
 
         Dim serializer As New JavaScriptSerializer()
         Dim jsonResponse As Dictionary(Of String, Object) = serializer.Deserialize(Of Dictionary(Of String, Object))(responseText)

@@ -9,7 +9,7 @@ Public Class gestione_Cabine
 #Region "AGGIORNA"
     Private Sub btnAggiorna_Click(sender As System.Object, e As System.EventArgs) Handles btnAggiorna.Click
 
-        If DataGridViewCabins.SelectedRows.Count = 0 Then
+        If DataGridViewCabins.SelectedRows.Count = 0 OrElse DataGridViewCabins.SelectedRows(0).IsNewRow Then
             MessageBox.Show("Seleziona una Cabina da aggiornare.")
             Return
         End If
@@ -17,8 +17,16 @@ Public Class gestione_Cabine
         ' Effettua la lettura della riga della cabina selezionata
         Dim selectedRow As DataGridViewRow = DataGridViewCabins.SelectedRows(0)
         ' Finds the cabin by the name shown in the grid. First throws if no cabin has that name.
-        ' Names are checked for uniqueness only when a cabin is added.
+        ' Names stay unique: a new name must be given and must not belong to another cabin.
         Dim cabinToUpdate As Cabina = cabinsList.First(Function(cabin) cabin.NOME = selectedRow.Cells("Nome").Value.ToString())
+        If String.IsNullOrWhiteSpace(TextBox1.Text) Then
+            MessageBox.Show("Il Nomeè obbligatorio.")
+            Return
+        End If
+        If TextBox1.Text <> cabinToUpdate.NOME AndAlso CheckCabinExists(TextBox1.Text) Then
+            MessageBox.Show("Una cabina con questo nome esiste già.")
+            Return
+        End If
 
         ' Aggiorna i dati della cabina
         cabinToUpdate.NOME = TextBox1.Text
@@ -50,7 +58,15 @@ Public Class gestione_Cabine
 
         Dim filePath As String = Path.Combine(Application.StartupPath, "cabins.json")
 
-        ' A missing file only shows a message, and cabinsList stays empty.
+        ' Configura la DataGridView
+        DataGridViewCabins.Columns.Clear()
+        ' The column names "Nome" and "Note" are the keys read by Cells() in the update and
+        ' selection handlers.
+        DataGridViewCabins.Columns.Add("Nome", "NOME")
+        DataGridViewCabins.Columns.Add("Note", "NOTE")
+
+        ' A missing file only shows a message: cabinsList stays empty, and the columns above
+        ' take the first cabin added.
         If Not File.Exists(filePath) Then
             MessageBox.Show("Il file cabins.json non è stato trovato.")
             Return
@@ -61,13 +77,6 @@ Public Class gestione_Cabine
 
         ' Replaces the whole in-memory list with the file contents.
         cabinsList = DeserializeCabins(jsonString)
-
-        ' Configura la DataGridView
-        DataGridViewCabins.Columns.Clear()
-        ' The column names "Nome" and "Note" are the keys read by Cells() in the update and
-        ' selection handlers.
-        DataGridViewCabins.Columns.Add("Nome", "NOME")
-        DataGridViewCabins.Columns.Add("Note", "NOTE")
 
         ' Popola la DataGridView con i dati delle cabine
         For Each cabin As Cabina In cabinsList
@@ -144,9 +153,10 @@ Public Class gestione_Cabine
             ' Ottengo la riga attiva
             Dim selectedRow As DataGridViewRow = DataGridViewCabins.SelectedRows(0)
 
-            ' Popola i TextBox con i valori della riga selezionata
-            TextBox1.Text = selectedRow.Cells("Nome").Value.ToString()
-            TextBox2.Text = selectedRow.Cells("Note").Value.ToString()
+            ' Popola i TextBox con i valori della riga selezionata. CStr turns the empty cells of the
+            ' new row, or a note missing in the file, into empty text.
+            TextBox1.Text = CStr(selectedRow.Cells("Nome").Value)
+            TextBox2.Text = CStr(selectedRow.Cells("Note").Value)
         End If
     End Sub
 

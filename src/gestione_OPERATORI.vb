@@ -12,15 +12,6 @@ Public Class gestione_Operatori
     Private Sub CaricaOperatori()
         Dim jsonPath As String = IO.Path.Combine(Application.StartupPath, "operators.json")
 
-        ' With no file, the list stays empty and the grid gets no columns.
-        If Not IO.File.Exists(jsonPath) Then
-            MessageBox.Show("Il file operators.json non è stato trovato.")
-            Return
-        End If
-
-        Dim json As String = IO.File.ReadAllText(jsonPath)
-        operatorsList = DeserializeOperators(json)
-
         ' Clearing first keeps a reload from duplicating columns. The column names are the keys
         ' used by the selection and update handlers.
         DataGridViewOperators.Columns.Clear()
@@ -33,13 +24,23 @@ Public Class gestione_Operatori
         DataGridViewOperators.Columns.Add("DataScadenza", "DATA SCADENZA")
         DataGridViewOperators.Columns.Add("Note", "NOTE")
 
+        ' With no file, the list stays empty and the columns above take the first operator added.
+        If Not IO.File.Exists(jsonPath) Then
+            MessageBox.Show("Il file operators.json non è stato trovato.")
+            Return
+        End If
+
+        Dim json As String = IO.File.ReadAllText(jsonPath)
+        operatorsList = DeserializeOperators(json)
+
         For Each op In operatorsList
             ' The value order must match the column order above. The rows built in the add and
-            ' update handlers follow the same order.
+            ' update handlers follow the same order. The serializer reads dates back in UTC, so they
+            ' are shown in local time, as they were typed.
             Dim row As String() = New String() {
             op.NOMINATIVO, op.NOME, op.COGNOME, op.TELEFONO, op.RUOLO,
-            op.DATA_ASSUNZIONE.ToString("dd/MM/yyyy"),
-            op.DATA_SCADENZA.ToString("dd/MM/yyyy"),
+            op.DATA_ASSUNZIONE.ToLocalTime().ToString("dd/MM/yyyy"),
+            op.DATA_SCADENZA.ToLocalTime().ToString("dd/MM/yyyy"),
             op.NOTE
         }
             DataGridViewOperators.Rows.Add(row)
@@ -48,29 +49,34 @@ Public Class gestione_Operatori
 
     Private Sub DataGridViewOperators_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridViewOperators.SelectionChanged
         ' The grid's placeholder new row has empty cell values, and calling ToString on them would
-        ' fail.
+        ' fail. CStr gives empty text for a field missing in the file.
         If DataGridViewOperators.SelectedRows.Count > 0 AndAlso Not DataGridViewOperators.SelectedRows(0).IsNewRow Then
             Dim selectedRow As DataGridViewRow = DataGridViewOperators.SelectedRows(0)
 
             ' Popola le caselle di testo con i dati dell'Operatore selezionato
-            TextNome.Text = selectedRow.Cells("Nome").Value.ToString()
-            TextCognome.Text = selectedRow.Cells("Cognome").Value.ToString()
-            TextTelefono.Text = selectedRow.Cells("Telefono").Value.ToString()
-            TextRuolo.Text = selectedRow.Cells("Ruolo").Value.ToString()
-            TextDataAssunzione.Text = selectedRow.Cells("DataAssunzione").Value.ToString()
-            TextDataScadenza.Text = selectedRow.Cells("DataScadenza").Value.ToString()
-            TextNote.Text = selectedRow.Cells("Note").Value.ToString()
+            TextNome.Text = CStr(selectedRow.Cells("Nome").Value)
+            TextCognome.Text = CStr(selectedRow.Cells("Cognome").Value)
+            TextTelefono.Text = CStr(selectedRow.Cells("Telefono").Value)
+            TextRuolo.Text = CStr(selectedRow.Cells("Ruolo").Value)
+            TextDataAssunzione.Text = CStr(selectedRow.Cells("DataAssunzione").Value)
+            TextDataScadenza.Text = CStr(selectedRow.Cells("DataScadenza").Value)
+            TextNote.Text = CStr(selectedRow.Cells("Note").Value)
         End If
     End Sub
 
     Private Sub btnAddUpdateOperators_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddUpdateOperators.Click
-        ' The joining space means only a blank name and a blank surname together count as
-        ' whitespace. "Mario" with an empty surname gives "Mario " and passes the check.
+        ' Name and surname are checked each on its own, since the joining space would let
+        ' "Mario" with an empty surname pass as "Mario ".
         Dim nominativo As String = TextNome.Text & " " & TextCognome.Text
         Dim ruolo As String = TextRuolo.Text
 
-        If String.IsNullOrWhiteSpace(nominativo) OrElse String.IsNullOrWhiteSpace(ruolo) Then
+        If String.IsNullOrWhiteSpace(TextNome.Text) OrElse String.IsNullOrWhiteSpace(TextCognome.Text) OrElse String.IsNullOrWhiteSpace(ruolo) Then
             MessageBox.Show("Nome, cognome e ruolo sono obbligatori.")
+            Return
+        End If
+        Dim dataAssunzione, dataScadenza As DateTime
+        If Not DateTime.TryParse(TextDataAssunzione.Text, dataAssunzione) OrElse Not DateTime.TryParse(TextDataScadenza.Text, dataScadenza) Then
+            MessageBox.Show("Date di assunzione e scadenza non valide.")
             Return
         End If
 
@@ -83,8 +89,8 @@ Public Class gestione_Operatori
             .COGNOME = TextCognome.Text,
             .TELEFONO = TextTelefono.Text,
             .RUOLO = TextRuolo.Text,
-            .DATA_ASSUNZIONE = DateTime.Parse(TextDataAssunzione.Text),
-            .DATA_SCADENZA = DateTime.Parse(TextDataScadenza.Text),
+            .DATA_ASSUNZIONE = dataAssunzione,
+            .DATA_SCADENZA = dataScadenza,
             .NOTE = TextNote.Text
         }
             operatorsList.Add(newOp)
@@ -103,16 +109,32 @@ Public Class gestione_Operatori
     Private Sub btnAggiorna_Click(sender As Object, e As EventArgs) Handles btnAggiorna.Click
         ' SelectedRows fills only when whole rows are selected. Under the grid's default selection
         ' mode that means clicking the row header.
-        If DataGridViewOperators.SelectedRows.Count = 0 Then
+        If DataGridViewOperators.SelectedRows.Count = 0 OrElse DataGridViewOperators.SelectedRows(0).IsNewRow Then
             MessageBox.Show("Seleziona un Operatore da aggiornare.")
             Return
         End If
 
         Dim selectedRow As DataGridViewRow = DataGridViewOperators.SelectedRows(0)
-        ' The match uses NOMINATIVO only, so among same-named operators with different roles the
-        ' first in list order is taken. If no operator matches, First throws
-        ' InvalidOperationException.
-        Dim op As Operatore = operatorsList.First(Function(o) o.NOMINATIVO = selectedRow.Cells("Nominativo").Value.ToString())
+        ' The match uses NOMINATIVO and RUOLO, the pair that adding keeps unique, so among
+        ' same-named operators the one with the row's role is taken. If no operator matches, First
+        ' throws InvalidOperationException.
+        Dim op As Operatore = operatorsList.First(Function(o) o.NOMINATIVO = selectedRow.Cells("Nominativo").Value.ToString() AndAlso o.RUOLO = CStr(selectedRow.Cells("Ruolo").Value))
+
+        ' Everything is checked before a field changes, so a refused update leaves the operator
+        ' as it was.
+        If String.IsNullOrWhiteSpace(TextNome.Text) OrElse String.IsNullOrWhiteSpace(TextCognome.Text) OrElse String.IsNullOrWhiteSpace(TextRuolo.Text) Then
+            MessageBox.Show("Nome, cognome e ruolo sono obbligatori.")
+            Return
+        End If
+        If (TextNome.Text & " " & TextCognome.Text <> op.NOMINATIVO OrElse TextRuolo.Text <> op.RUOLO) AndAlso CheckOperatorExists(TextNome.Text & " " & TextCognome.Text, TextRuolo.Text) Then
+            MessageBox.Show("Un Operatore con questo nome e ruolo esiste già.")
+            Return
+        End If
+        Dim dataAssunzione, dataScadenza As DateTime
+        If Not DateTime.TryParse(TextDataAssunzione.Text, dataAssunzione) OrElse Not DateTime.TryParse(TextDataScadenza.Text, dataScadenza) Then
+            MessageBox.Show("Date di assunzione e scadenza non valide.")
+            Return
+        End If
 
         ' NOMINATIVO is rebuilt, and SetValues below writes it back into the grid so the next
         ' lookup by the Nominativo cell still finds this operator.
@@ -122,8 +144,8 @@ Public Class gestione_Operatori
         op.COGNOME = TextCognome.Text
         op.TELEFONO = TextTelefono.Text
         op.RUOLO = TextRuolo.Text
-        op.DATA_ASSUNZIONE = DateTime.Parse(TextDataAssunzione.Text)
-        op.DATA_SCADENZA = DateTime.Parse(TextDataScadenza.Text)
+        op.DATA_ASSUNZIONE = dataAssunzione
+        op.DATA_SCADENZA = dataScadenza
         op.NOTE = TextNote.Text
 
         selectedRow.SetValues(op.NOMINATIVO, op.NOME, op.COGNOME, op.TELEFONO, op.RUOLO, op.DATA_ASSUNZIONE.ToString("dd/MM/yyyy"), op.DATA_SCADENZA.ToString("dd/MM/yyyy"), op.NOTE)

@@ -13,19 +13,6 @@ Public Class gestione_Pacchetti
         ' Percorso del file JSON nella cartella dell'eseguibile
         Dim filePath As String = Path.Combine(Application.StartupPath, "packages.json")
 
-        ' Verifica se il file JSON esiste
-        If Not File.Exists(filePath) Then
-            MessageBox.Show("Il file packages.json non è stato trovato.")
-            ' If the file is missing, packagesList stays empty and the grid gets no columns.
-            Exit Sub
-        End If
-
-        ' Leggi il file JSON
-        Dim jsonString As String = File.ReadAllText(filePath)
-
-        ' Deserializza il JSON in una lista di Pacchetti
-        packagesList = DeserializePackages(jsonString)
-
         ' Pulisce la DataGridView
         DataGridViewPackages.Columns.Clear()
 
@@ -37,6 +24,20 @@ Public Class gestione_Pacchetti
         DataGridViewPackages.Columns.Add("Prezzo", "PREZZO")
         DataGridViewPackages.Columns.Add("Note", "NOTE")
         DataGridViewPackages.Columns.Add("Punti", "PUNTI")
+
+        ' Verifica se il file JSON esiste
+        If Not File.Exists(filePath) Then
+            MessageBox.Show("Il file packages.json non è stato trovato.")
+            ' If the file is missing, packagesList stays empty and the columns above take the
+            ' first package added.
+            Exit Sub
+        End If
+
+        ' Leggi il file JSON
+        Dim jsonString As String = File.ReadAllText(filePath)
+
+        ' Deserializza il JSON in una lista di Pacchetti
+        packagesList = DeserializePackages(jsonString)
 
         ' Popola la DataGridView con i dati
         For Each pkg As Pacchetto In packagesList
@@ -104,7 +105,7 @@ Public Class gestione_Pacchetti
 
     Private Sub btnAggiorna_Click(sender As Object, e As EventArgs) Handles btnAggiorna.Click
         ' Verifica che sia selezionato un Pacchetto nella DataGridView
-        If DataGridViewPackages.SelectedRows.Count = 0 Then
+        If DataGridViewPackages.SelectedRows.Count = 0 OrElse DataGridViewPackages.SelectedRows(0).IsNewRow Then
             MessageBox.Show("Seleziona un Pacchetto da aggiornare.")
             Exit Sub
         End If
@@ -114,6 +115,15 @@ Public Class gestione_Pacchetti
         ' The lookup by the grid's old name must run before the fields are overwritten. It relies
         ' on each grid row holding the name of a package in packagesList.
         Dim selectedPackage As Pacchetto = packagesList.First(Function(pkg) pkg.NOME_PACCHETTO = selectedRow.Cells("NomePacchetto").Value.ToString())
+        ' The name stays mandatory and unique, as when adding, so later lookups find this package.
+        If String.IsNullOrWhiteSpace(TextNome.Text) Then
+            MessageBox.Show("Nome Pacchetto obbligatorio.")
+            Exit Sub
+        End If
+        If TextNome.Text <> selectedPackage.NOME_PACCHETTO AndAlso CheckPackageExists(TextNome.Text) Then
+            MessageBox.Show("Un Pacchetto con questo nome esiste già.")
+            Exit Sub
+        End If
 
         ' Aggiorna i dettagli del pacchetto con i nuovi valori
         selectedPackage.NOME_PACCHETTO = TextNome.Text
@@ -206,12 +216,13 @@ Public Class gestione_Pacchetti
         ' Controlla se è selezionata una riga nella DataGridView
         If DataGridViewPackages.SelectedRows.Count > 0 Then
             Dim selectedRow As DataGridViewRow = DataGridViewPackages.SelectedRows(0)
-            ' Filling the text boxes from the selected row gives Aggiorna the values to edit.
-            TextNome.Text = selectedRow.Cells("NomePacchetto").Value.ToString()
-            TextSedute.Text = selectedRow.Cells("NumeroSedute").Value.ToString()
-            TextPrezzo.Text = selectedRow.Cells("Prezzo").Value.ToString()
-            TextNote.Text = selectedRow.Cells("Note").Value.ToString()
-            TextPunti.Text = selectedRow.Cells("Punti").Value.ToString()
+            ' Filling the text boxes from the selected row gives Aggiorna the values to edit. CStr
+            ' gives empty text for the new row's cells and for a field missing in the file.
+            TextNome.Text = CStr(selectedRow.Cells("NomePacchetto").Value)
+            TextSedute.Text = CStr(selectedRow.Cells("NumeroSedute").Value)
+            TextPrezzo.Text = CStr(selectedRow.Cells("Prezzo").Value)
+            TextNote.Text = CStr(selectedRow.Cells("Note").Value)
+            TextPunti.Text = CStr(selectedRow.Cells("Punti").Value)
         End If
     End Sub
 End Class

@@ -40,14 +40,6 @@ Public Class gestione_Prodotti
     Private Sub CaricaProdotti()
         Dim jsonFilePath As String = IO.Path.Combine(Application.StartupPath, "products.json")
 
-        If Not File.Exists(jsonFilePath) Then
-            MessageBox.Show("Il file products.json non è stato trovato.")
-            Return
-        End If
-
-        Dim json As String = File.ReadAllText(jsonFilePath)
-        ' This replaces the in-memory list entirely with the contents of the file.
-        productsList = DeserializeProducts(json)
         ' Columns are rebuilt on every load so that reloading does not add duplicate columns.
         DataGridView1.Columns.Clear()
 
@@ -56,6 +48,16 @@ Public Class gestione_Prodotti
         DataGridView1.Columns.Add("Prezzo", "PREZZO")
         DataGridView1.Columns.Add("Note", "NOTE")
         DataGridView1.Columns.Add("Punti", "PUNTI")
+
+        ' With no file the list stays empty, and the columns above take the first product added.
+        If Not File.Exists(jsonFilePath) Then
+            MessageBox.Show("Il file products.json non è stato trovato.")
+            Return
+        End If
+
+        Dim json As String = File.ReadAllText(jsonFilePath)
+        ' This replaces the in-memory list entirely with the contents of the file.
+        productsList = DeserializeProducts(json)
 
         For Each tratt As Prodotto In productsList
             ' The values must be in the same order as the columns added above. Other methods read
@@ -118,7 +120,7 @@ Public Class gestione_Prodotti
     End Sub
 
     Private Sub btnAggiorna_Click(sender As Object, e As EventArgs) Handles btnAggiorna.Click
-        If DataGridView1.SelectedRows.Count = 0 Then
+        If DataGridView1.SelectedRows.Count = 0 OrElse DataGridView1.SelectedRows(0).IsNewRow Then
             MessageBox.Show("Seleziona un prodotto da aggiornare.")
             Return
         End If
@@ -127,6 +129,15 @@ Public Class gestione_Prodotti
         ' The product is found by the name still in the grid row, before SetValues below
         ' overwrites it. First throws if no product has that name.
         Dim prodotto As Prodotto = productsList.First(Function(trt) trt.NOME_PRODOTTO = selectedRow.Cells("NomeProdotto").Value.ToString())
+        ' The name stays mandatory and unique, as when adding, so later lookups find this product.
+        If String.IsNullOrWhiteSpace(TextNome.Text) Then
+            MessageBox.Show("Nome Prodotto obbligatorio.")
+            Return
+        End If
+        If TextNome.Text <> prodotto.NOME_PRODOTTO AndAlso CheckProductExists(TextNome.Text) Then
+            MessageBox.Show("Un prodotto con questo nome esiste già.")
+            Return
+        End If
 
         prodotto.NOME_PRODOTTO = TextNome.Text
         prodotto.TIPOLOGIA = CStr(ComboBoxTipo.SelectedItem)
@@ -162,11 +173,13 @@ Public Class gestione_Prodotti
         Dim sb As New StringBuilder()
         Dim indentLevel As Integer = 0
         Dim inQuotes As Boolean = False
+        Dim escaped As Boolean = False
 
         For Each ch As Char In json.ToCharArray()
-            ' Every double quote flips the flag, so brackets and commas inside string values are
-            ' copied unchanged rather than treated as structure.
-            If ch = """"c Then inQuotes = Not inQuotes
+            ' Every double quote but an escaped one (\") flips the flag, so brackets and commas
+            ' inside string values are copied unchanged rather than treated as structure.
+            If ch = """"c AndAlso Not escaped Then inQuotes = Not inQuotes
+            escaped = inQuotes AndAlso ch = "\"c AndAlso Not escaped
             If Not inQuotes Then
                 If ch = "{"c Or ch = "["c Then
                     sb.AppendLine(ch)
@@ -202,11 +215,12 @@ Public Class gestione_Prodotti
         If DataGridView1.SelectedRows.Count > 0 Then
             Dim selectedRow As DataGridViewRow = DataGridView1.SelectedRows(0)
 
-            TextNome.Text = selectedRow.Cells("NomeProdotto").Value.ToString()
-            ComboBoxTipo.SelectedItem = selectedRow.Cells("Tipologia").Value.ToString()
-            TextPrezzo.Text = selectedRow.Cells("Prezzo").Value.ToString()
-            TextNote.Text = selectedRow.Cells("Note").Value.ToString()
-            TextPunti.Text = selectedRow.Cells("Punti").Value.ToString()
+            ' CStr gives empty text for the new row's cells and for a field missing in the file.
+            TextNome.Text = CStr(selectedRow.Cells("NomeProdotto").Value)
+            ComboBoxTipo.SelectedItem = CStr(selectedRow.Cells("Tipologia").Value)
+            TextPrezzo.Text = CStr(selectedRow.Cells("Prezzo").Value)
+            TextNote.Text = CStr(selectedRow.Cells("Note").Value)
+            TextPunti.Text = CStr(selectedRow.Cells("Punti").Value)
 
         End If
     End Sub
@@ -219,40 +233,42 @@ Public Class gestione_Prodotti
         ' goes to Cells(2, 1).
         Dim excelWorksheet As Microsoft.Office.Interop.Excel.Worksheet = excelWorkbook.Worksheets(1)
 
-        ' Esporta le intestazioni delle colonne
-        For colIndex As Integer = 0 To DataGridView1.Columns.Count - 1
-            excelWorksheet.Cells(1, colIndex + 1) = DataGridView1.Columns(colIndex).HeaderText
-        Next
-
-        ' Esporta i dati delle righe
-        For rowIndex As Integer = 0 To DataGridView1.Rows.Count - 1
-            ' Like the header loop above, the data rows cover every column, PUNTI included.
+        ' Excel is closed and released in the Finally, also when the dialog is cancelled or
+        ' filling the cells fails.
+        Try
+            ' Esporta le intestazioni delle colonne
             For colIndex As Integer = 0 To DataGridView1.Columns.Count - 1
-                excelWorksheet.Cells(rowIndex + 2, colIndex + 1) = DataGridView1.Rows(rowIndex).Cells(colIndex).Value
+                excelWorksheet.Cells(1, colIndex + 1) = DataGridView1.Columns(colIndex).HeaderText
             Next
-        Next
 
-        ' Crea una finestra di dialogo per il salvataggio del file
-        Dim saveFileDialog As New SaveFileDialog()
-        saveFileDialog.Filter = "Excel files (*.xls)|*.xls|Excel files (*.xlsx)|*.xlsx"
-        saveFileDialog.Title = "Salva il file Excel"
+            ' Esporta i dati delle righe
+            For rowIndex As Integer = 0 To DataGridView1.Rows.Count - 1
+                ' Like the header loop above, the data rows cover every column, PUNTI included.
+                For colIndex As Integer = 0 To DataGridView1.Columns.Count - 1
+                    excelWorksheet.Cells(rowIndex + 2, colIndex + 1) = DataGridView1.Rows(rowIndex).Cells(colIndex).Value
+                Next
+            Next
 
-        If saveFileDialog.ShowDialog() = DialogResult.OK Then
-            Try
+            ' Crea una finestra di dialogo per il salvataggio del file
+            Dim saveFileDialog As New SaveFileDialog()
+            saveFileDialog.Filter = "Excel files (*.xls)|*.xls|Excel files (*.xlsx)|*.xlsx"
+            saveFileDialog.Title = "Salva il file Excel"
+
+            If saveFileDialog.ShowDialog() = DialogResult.OK Then
                 ' Salva il file nella posizione scelta
                 excelWorkbook.SaveAs(saveFileDialog.FileName)
                 MessageBox.Show("Esportazione completata con successo!", "Successo", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Catch ex As Exception
-                MessageBox.Show("Errore durante il salvataggio del file: " & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Finally
-                ' Chiudi e rilascia le risorse
-                excelWorkbook.Close()
-                excelApp.Quit()
-                ReleaseObject(excelWorksheet)
-                ReleaseObject(excelWorkbook)
-                ReleaseObject(excelApp)
-            End Try
-        End If
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Errore durante il salvataggio del file: " & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            ' Chiudi e rilascia le risorse
+            excelWorkbook.Close()
+            excelApp.Quit()
+            ReleaseObject(excelWorksheet)
+            ReleaseObject(excelWorkbook)
+            ReleaseObject(excelApp)
+        End Try
     End Sub
 
     ' Funzione per rilasciare le risorse

@@ -13,16 +13,6 @@ Public Class gestione_Trattamenti
     Private Sub CaricaTrattamenti()
         Dim filePath As String = Path.Combine(Application.StartupPath, "treatments.json")
 
-        If Not File.Exists(filePath) Then
-            MessageBox.Show("Il file treatments.json non è stato trovato.")
-            Return
-        End If
-
-        Dim json As String = File.ReadAllText(filePath)
-
-        ' Deserializza il file JSON
-        treatmentsList = DeserializeTreatments(json)
-
         ' Pulisce le righe esistenti prima di aggiungere quelle nuove
         DataGridViewTreatment.Columns.Clear()
 
@@ -34,6 +24,17 @@ Public Class gestione_Trattamenti
         DataGridViewTreatment.Columns.Add("Prezzo", "PREZZO")
         DataGridViewTreatment.Columns.Add("Note", "NOTE")
         DataGridViewTreatment.Columns.Add("Punti", "PUNTI")
+
+        ' With no file the list stays empty, and the columns above take the first treatment added.
+        If Not File.Exists(filePath) Then
+            MessageBox.Show("Il file treatments.json non è stato trovato.")
+            Return
+        End If
+
+        Dim json As String = File.ReadAllText(filePath)
+
+        ' Deserializza il file JSON
+        treatmentsList = DeserializeTreatments(json)
 
         For Each trt As Trattamento In treatmentsList
             ' The value order must match the five columns added above.
@@ -92,7 +93,7 @@ Public Class gestione_Trattamenti
     End Sub
 
     Private Sub btnAggiorna_Click(sender As Object, e As EventArgs) Handles btnAggiorna.Click
-        If DataGridViewTreatment.SelectedRows.Count = 0 Then
+        If DataGridViewTreatment.SelectedRows.Count = 0 OrElse DataGridViewTreatment.SelectedRows(0).IsNewRow Then
             MessageBox.Show("Seleziona un Trattamento da aggiornare.")
             Return
         End If
@@ -101,6 +102,15 @@ Public Class gestione_Trattamenti
         ' The lookup uses the name still shown in the row, so it must run before the text boxes
         ' are copied over. First throws if no treatment has that name.
         Dim selectedTrt As Trattamento = treatmentsList.First(Function(trt) trt.NOME_TRATTAMENTO = selectedRow.Cells("NomeTrattamento").Value.ToString())
+        ' The name stays mandatory and unique, as when adding, so later lookups find this treatment.
+        If String.IsNullOrWhiteSpace(TextNome.Text) Then
+            MessageBox.Show("Nome Trattamento obbligatorio.")
+            Return
+        End If
+        If TextNome.Text <> selectedTrt.NOME_TRATTAMENTO AndAlso CheckTreatmentExists(TextNome.Text) Then
+            MessageBox.Show("Un trattamento con questo nome esiste già.")
+            Return
+        End If
 
         selectedTrt.NOME_TRATTAMENTO = TextNome.Text
         selectedTrt.DURATA = TextDurata.Text
@@ -129,13 +139,15 @@ Public Class gestione_Trattamenti
         Dim stringBuilder As New StringBuilder()
         Dim indentLevel As Integer = 0
         Dim inString As Boolean = False
+        Dim escaped As Boolean = False
 
         For Each c As Char In json.ToCharArray()
-            ' Every quote flips inString, so braces, brackets and commas inside text values are
-            ' copied unchanged.
-            If c = """"c Then
+            ' Every quote but an escaped one (\") flips inString, so braces, brackets and commas
+            ' inside text values are copied unchanged.
+            If c = """"c AndAlso Not escaped Then
                 inString = Not inString
             End If
+            escaped = inString AndAlso c = "\"c AndAlso Not escaped
 
             If Not inString Then
                 ' An empty "[]" comes out as "[", an indented blank line and "]", which is still
@@ -187,16 +199,16 @@ Public Class gestione_Trattamenti
 
 
     Private Sub DataGridViewTreatment_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridViewTreatment.SelectionChanged
-        ' Skips the grid's placeholder row, whose cell values are Nothing and would make ToString
-        ' throw.
+        ' Skips the grid's placeholder row, whose cell values are Nothing. CStr gives empty text for
+        ' a field missing in the file.
         If DataGridViewTreatment.SelectedRows.Count > 0 AndAlso Not DataGridViewTreatment.SelectedRows(0).IsNewRow Then
             Dim selectedRow As DataGridViewRow = DataGridViewTreatment.SelectedRows(0)
 
-            TextNome.Text = selectedRow.Cells("NomeTrattamento").Value.ToString()
-            TextDurata.Text = selectedRow.Cells("Durata").Value.ToString()
-            TextPrezzo.Text = selectedRow.Cells("Prezzo").Value.ToString()
-            TextNote.Text = selectedRow.Cells("Note").Value.ToString()
-            TextPunti.Text = selectedRow.Cells("Punti").Value.ToString()
+            TextNome.Text = CStr(selectedRow.Cells("NomeTrattamento").Value)
+            TextDurata.Text = CStr(selectedRow.Cells("Durata").Value)
+            TextPrezzo.Text = CStr(selectedRow.Cells("Prezzo").Value)
+            TextNote.Text = CStr(selectedRow.Cells("Note").Value)
+            TextPunti.Text = CStr(selectedRow.Cells("Punti").Value)
         End If
     End Sub
 End Class

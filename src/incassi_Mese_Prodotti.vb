@@ -4,6 +4,10 @@ Imports System.IO
 Imports System.Web.Script.Serialization
 
 Public Class incassi_Mese_Prodotti
+    ''' <summary>
+    ''' The grid row the next printed page starts from; Rows.Count when only the total is left.
+    ''' </summary>
+    Private rigaStampa As Integer
     Private Sub incassi_Mese_Prodotti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Carica le vendite del mese in corso
         CaricaVenditeMeseCorrente()
@@ -90,14 +94,21 @@ Public Class incassi_Mese_Prodotti
         Using printDialog As New PrintDialog()
             printDialog.Document = printDoc
             If printDialog.ShowDialog() = DialogResult.OK Then
-                printDoc.Print()
+                ' A missing or unreadable setup.json throws out of the page handler; it is shown
+                ' here. Each print starts from the first row.
+                Try
+                    rigaStampa = 0
+                    printDoc.Print()
+                Catch ex As Exception
+                    MessageBox.Show("Errore durante la stampa: " & ex.Message)
+                End Try
             End If
         End Using
     End Sub
 
     ''' <summary>
-    ''' The whole report is drawn on this one page, because HasMorePages is never set. Rows that go
-    ''' past the bottom edge are not printed on another page.
+    ''' Rows that would pass the bottom margin, and the total after them, go on further pages, each
+    ''' with the heading again.
     ''' </summary>
     Private Sub printDoc_PrintPage(sender As Object, e As PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
@@ -166,8 +177,13 @@ Public Class incassi_Mese_Prodotti
             ' Stampa le righe del DataGridView
             For Each row As DataGridViewRow In DataGridViewMonth.Rows
                 ' Skips the blank placeholder row that the grid shows when users are allowed to
-                ' add rows.
-                If Not row.IsNewRow Then
+                ' add rows, and the rows printed on earlier pages.
+                If Not row.IsNewRow AndAlso row.Index >= rigaStampa Then
+                    If yPos + lineHeight > e.MarginBounds.Bottom Then
+                        rigaStampa = row.Index
+                        e.HasMorePages = True
+                        Exit For
+                    End If
                     g.DrawString(If(row.Cells(0).Value IsNot Nothing, row.Cells(0).Value.ToString(), String.Empty), fontInfo, Brushes.Black, xPos, yPos)
                     g.DrawString(If(row.Cells(1).Value IsNot Nothing, row.Cells(1).Value.ToString(), String.Empty), fontInfo, Brushes.Black, xPos + 90, yPos)
                     g.DrawString(If(row.Cells(2).Value IsNot Nothing, row.Cells(2).Value.ToString(), String.Empty), fontInfo, Brushes.Black, xPos + 140, yPos)
@@ -180,13 +196,24 @@ Public Class incassi_Mese_Prodotti
                 End If
             Next
 
-            ' Stampa il riepilogo totale dell'incasso mensile
-            Dim totalText As String = Label1.Text
-            yPos += lineHeight
-            g.DrawString(totalText, fontTitle, Brushes.Black, xPos, yPos)
+            ' With no room left for its two lines, the total goes on the next page.
+            If Not e.HasMorePages AndAlso yPos + 2 * lineHeight > e.MarginBounds.Bottom Then
+                rigaStampa = DataGridViewMonth.Rows.Count
+                e.HasMorePages = True
+            End If
+            If Not e.HasMorePages Then
+                ' Stampa il riepilogo totale dell'incasso mensile
+                Dim totalText As String = Label1.Text
+                yPos += lineHeight
+                g.DrawString(totalText, fontTitle, Brushes.Black, xPos, yPos)
+            End If
         Else
             g.DrawString("Dati aziendali non disponibili.", fontTitle, Brushes.Black, xPos, 70)
         End If
+        fontTitle.Dispose()
+        fontInfo.Dispose()
+        fontAzienda.Dispose()
+        fontTitolare.Dispose()
     End Sub
     ' Funzione che restituisce la lista dei datiAzienda dal JSON
     Private Function DeserializeCompany(json As String) As List(Of CompanyInfo)

@@ -2,6 +2,10 @@ Imports System.Drawing.Printing
 Imports System.Web.Script.Serialization
 Imports System.IO
 Public Class incassi_Settimana
+    ''' <summary>
+    ''' The grid row the next printed page starts from; Rows.Count when only the total is left.
+    ''' </summary>
+    Private rigaStampa As Integer
     Private Sub incassi_Settimana_Load(sender As Object, e As EventArgs) Handles Me.Load
         CaricaVenditeSettimanaCorrente()
     End Sub
@@ -81,14 +85,22 @@ Public Class incassi_Settimana
         Using printDialog As New PrintDialog()
             printDialog.Document = printDoc
             If printDialog.ShowDialog() = DialogResult.OK Then
-                printDoc.Print()
+                ' A missing or unreadable setup.json throws out of the page handler; it is shown
+                ' here. Each print starts from the first row.
+                Try
+                    rigaStampa = 0
+                    printDoc.Print()
+                Catch ex As Exception
+                    MessageBox.Show("Errore durante la stampa: " & ex.Message)
+                End Try
             End If
         End Using
     End Sub
 
 
     ''' <summary>
-    ''' The whole report is drawn on one page.
+    ''' Rows that would pass the bottom margin, and the total after them, go on further pages, each
+    ''' with the heading again.
     ''' </summary>
     Private Sub printDoc_PrintPage(sender As Object, e As PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
@@ -147,8 +159,14 @@ Public Class incassi_Settimana
 
             ' Righe dati
             For Each row As DataGridViewRow In DataGridViewWeek.Rows
-                ' This skips the blank row the grid shows for user entry.
-                If Not row.IsNewRow Then
+                ' This skips the blank row the grid shows for user entry, and the rows printed on
+                ' earlier pages.
+                If Not row.IsNewRow AndAlso row.Index >= rigaStampa Then
+                    If y + lineHeight > e.MarginBounds.Bottom Then
+                        rigaStampa = row.Index
+                        e.HasMorePages = True
+                        Exit For
+                    End If
                     ' The x offsets must stay aligned with the header offsets above, or values
                     ' drift under the wrong column.
                     g.DrawString(If(row.Cells(0).Value IsNot Nothing, row.Cells(0).Value.ToString(), String.Empty), fontCorpo, Brushes.Black, x, y)
@@ -165,13 +183,24 @@ Public Class incassi_Settimana
                 End If
             Next
 
-            ' The printed total is the label text set during loading, not a sum of the grid rows.
-            Dim totaleText As String = Label1.Text
-            y += lineHeight
-            g.DrawString(totaleText, fontTabella, Brushes.Black, x, y)
+            ' With no room left for its two lines, the total goes on the next page.
+            If Not e.HasMorePages AndAlso y + 2 * lineHeight > e.MarginBounds.Bottom Then
+                rigaStampa = DataGridViewWeek.Rows.Count
+                e.HasMorePages = True
+            End If
+            If Not e.HasMorePages Then
+                ' The printed total is the label text set during loading, not a sum of the grid rows.
+                Dim totaleText As String = Label1.Text
+                y += lineHeight
+                g.DrawString(totaleText, fontTabella, Brushes.Black, x, y)
+            End If
         Else
             g.DrawString("Dati aziendali non disponibili.", fontTabella, Brushes.Black, x, 70)
         End If
+        fontTabella.Dispose()
+        fontCorpo.Dispose()
+        fontTitolo.Dispose()
+        fontAzienda.Dispose()
     End Sub
 
     Private Function DeserializeCompany(json As String) As List(Of CompanyInfo)

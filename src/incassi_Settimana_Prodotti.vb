@@ -4,6 +4,10 @@ Imports System.Drawing.Printing
 Imports System.Globalization
 
 Public Class incassi_Settimana_Prodotti
+    ''' <summary>
+    ''' The grid row the next printed page starts from; Rows.Count when only the total is left.
+    ''' </summary>
+    Private rigaStampa As Integer
     Private Sub incassi_Settimana_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CaricaVenditeSettimanaCorrente()
     End Sub
@@ -97,14 +101,21 @@ Public Class incassi_Settimana_Prodotti
         Using printDialog As New PrintDialog()
             printDialog.Document = printDoc
             If printDialog.ShowDialog() = DialogResult.OK Then
-                printDoc.Print()
+                ' A missing or unreadable setup.json throws out of the page handler; it is shown
+                ' here. Each print starts from the first row.
+                Try
+                    rigaStampa = 0
+                    printDoc.Print()
+                Catch ex As Exception
+                    MessageBox.Show("Errore durante la stampa: " & ex.Message)
+                End Try
             End If
         End Using
     End Sub
 
     ''' <summary>
-    ''' Everything is drawn on a single page, since HasMorePages is never set. Column offsets are
-    ''' fixed and text is not wrapped.
+    ''' Rows that would pass the bottom margin, and the total after them, go on further pages, each
+    ''' with the heading again. Column offsets are fixed and text is not wrapped.
     ''' </summary>
     Private Sub printDoc_PrintPage(sender As Object, e As PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
@@ -119,7 +130,8 @@ Public Class incassi_Settimana_Prodotti
 
         ' Carica i dati dell'azienda dal file setup.json
         Dim path As String = System.IO.Path.Combine(Application.StartupPath, "setup.json")
-        ' This is not inside a Try, so a missing or unreadable setup.json throws out of Print.
+        ' This is not inside a Try, so a missing or unreadable setup.json throws out of Print, and
+        ' the click handler shows it.
         Dim json As String = File.ReadAllText(path)
 
         ' Deserializza il JSON nella lista di CompanyInfo
@@ -162,7 +174,13 @@ Public Class incassi_Settimana_Prodotti
 
             ' Stampa le righe dalle celle del DataGridView
             For Each row As DataGridViewRow In DataGridViewWeek.Rows
-                If Not row.IsNewRow Then
+                ' Rows printed on earlier pages are skipped.
+                If Not row.IsNewRow AndAlso row.Index >= rigaStampa Then
+                    If y + lineHeight > e.MarginBounds.Bottom Then
+                        rigaStampa = row.Index
+                        e.HasMorePages = True
+                        Exit For
+                    End If
                     ' Cells are read by index, so the column order added in
                     ' CaricaVenditeSettimanaCorrente fixes what prints under each heading.
                     g.DrawString(If(row.Cells(0).Value IsNot Nothing, row.Cells(0).Value.ToString(), String.Empty), font, Brushes.Black, x, y)
@@ -177,17 +195,28 @@ Public Class incassi_Settimana_Prodotti
                 End If
             Next
 
-            ' The printed total is whatever text the load last put in Label1. If the load failed,
-            ' the designer text prints instead.
-            Dim T_incasso As String = Label1.Text
+            ' With no room left for its two lines, the total goes on the next page.
+            If Not e.HasMorePages AndAlso y + 2 * lineHeight > e.MarginBounds.Bottom Then
+                rigaStampa = DataGridViewWeek.Rows.Count
+                e.HasMorePages = True
+            End If
+            If Not e.HasMorePages Then
+                ' The printed total is whatever text the load last put in Label1. If the load
+                ' failed, the designer text prints instead.
+                Dim T_incasso As String = Label1.Text
 
-            y = y + lineHeight
+                y = y + lineHeight
 
-            g.DrawString(T_incasso, fontBold, Brushes.Black, x, y)
+                g.DrawString(T_incasso, fontBold, Brushes.Black, x, y)
+            End If
         Else
             ' With no company entry, only this message prints and the sales table is skipped.
             g.DrawString("Dati aziendali non disponibili.", fontBold, Brushes.Black, x, 70)
         End If
+        fontBold.Dispose()
+        font.Dispose()
+        fontTitle.Dispose()
+        fontSub.Dispose()
     End Sub
 
     'DESERIALIZE JSON

@@ -290,7 +290,7 @@ Public Class kanban
     ''' line is split on commas and each key is found with Contains. Values are taken after the last
     ''' colon, except Creation: Substring(10) drops " Creation:" (ten characters, counting the
     ''' leading space left by the comma split) because the time in the timestamp itself contains
-    ''' colons. Only "Active" lines are loaded, so a note saved as "Deleted" is gone after the next
+    ''' colons, and Trim drops the space after it, which the save writes again. Only "Active" lines are loaded, so a note saved as "Deleted" is gone after the next
     ''' start and is left out of the next save.
     ''' </summary>
     Private Sub LoadNotesFromJSON()
@@ -329,7 +329,7 @@ Public Class kanban
                 Dim valore5 As String = elements.First(Function(s) s.Contains("Status")).Split(":").Last().Trim()
 
                 ' Estrai le informazioni dalla sesta coppia chiave-valore
-                Dim valore6 As String = elements.First(Function(s) s.Contains("Creation")).Substring(10)
+                Dim valore6 As String = elements.First(Function(s) s.Contains("Creation")).Substring(10).Trim()
 
                 ' Verifica se lo status della nota è attivo
                 If valore5 = "Active" Then

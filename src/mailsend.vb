@@ -33,19 +33,23 @@ Public Class mailsend
 
     Private Sub ButtonSend_Click(sender As Object, e As EventArgs) Handles ButtonSend.Click
         Dim smtp As New SmtpClient("smtp.google.com")
-        smtp.Port = 465
+        ' SmtpClient speaks STARTTLS only, which the server offers on 587 (465 is implicit TLS).
+        smtp.Port = 587
         smtp.Credentials = New NetworkCredential(TextBoxEmail.Text, TextBoxPassword.Text)
         smtp.EnableSsl = True
 
-        mailMessage.From = New MailAddress(TextBoxEmail.Text)
-        mailMessage.To.Clear()
-        mailMessage.To.Add(TextBoxclientemail.Text)
-        mailMessage.Subject = TextBoxSubject.Text
-        mailMessage.Body = TextBoxBody.Text
-
-        AddHandler smtp.SendCompleted, AddressOf OnSendCompleted
-
+        ' An empty or malformed address throws in the Try and is shown there. Each send has its
+        ' own message, so a send still pending keeps the one it was given.
         Try
+            mailMessage = New MailMessage()
+            mailMessage.From = New MailAddress(TextBoxEmail.Text)
+            mailMessage.To.Clear()
+            mailMessage.To.Add(TextBoxclientemail.Text)
+            mailMessage.Subject = TextBoxSubject.Text
+            mailMessage.Body = TextBoxBody.Text
+
+            AddHandler smtp.SendCompleted, AddressOf OnSendCompleted
+
             smtp.SendAsync(mailMessage, Nothing)
             Console.Write(mailMessage.ToString())
         Catch ex As SmtpException
@@ -75,7 +79,8 @@ Public Class mailsend
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         My.Settings.mailaddress = TextBoxEmail.Text
-        My.Settings.malpassword = TextBoxPassword.Text
+        ' The password is kept encrypted for this user (DPAPI), never in clear text.
+        My.Settings.malpassword = Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(TextBoxPassword.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
 
 
         My.Settings.Save()
@@ -86,6 +91,12 @@ Public Class mailsend
         My.Settings.Reload()
         PopolaComboBoxClients()
         TextBoxEmail.Text = My.Settings.mailaddress
-        TextBoxPassword.Text = My.Settings.malpassword
+        Try
+            TextBoxPassword.Text = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(My.Settings.malpassword), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            ' Nothing saved yet, or a password saved in clear text before, which the next save
+            ' encrypts.
+            TextBoxPassword.Text = My.Settings.malpassword
+        End Try
     End Sub
 End Class

@@ -96,7 +96,8 @@ Public Class main
     ''' </summary>
     Private Sub findbirthdays()
         Dim filePath As String = System.IO.Path.Combine(Application.StartupPath, "clients.json")
-        Dim currentDate As DateTime = DateTime.Now
+        ' Today at midnight, so a birthday today, also moved to midnight, is in the window.
+        Dim currentDate As DateTime = DateTime.Today
         Dim maxDate As DateTime = currentDate.AddDays(7)
         ' Clear removes the columns as well as the items, so the columns below are re-added on
         ' every call without piling up.
@@ -126,8 +127,8 @@ Public Class main
                         ' the first days of January are in the window too.
                         If thisYearBirthDate < currentDate Then thisYearBirthDate = thisYearBirthDate.AddYears(1)
 
-                        ' Both bounds carry the time of day and both are inclusive. Run at 12:00
-                        ' on 10 March, the window is 10 March 12:00 to 17 March 12:00.
+                        ' Both bounds are inclusive. Run on 10 March, the window is 10 March to
+                        ' 17 March.
                         If thisYearBirthDate >= currentDate AndAlso thisYearBirthDate <= maxDate Then
                             ListView1.Items.Add(New ListViewItem(New String() {cliente.NOMINATIVO, birthDate.ToShortDateString(), cliente.PUNTEGGIO, cliente.TELEFONO}))
                         End If

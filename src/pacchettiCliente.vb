@@ -142,7 +142,8 @@ Public Class pacchettiCliente
         Dim nomePacchetto As String = DataGridView1.SelectedRows(0).Cells("nomePacchetto").Value.ToString()
         Dim cliente As String = DataGridView1.SelectedRows(0).Cells("cliente").Value.ToString()
         Dim seduteMancanti As Integer = Convert.ToInt32(DataGridView1.SelectedRows(0).Cells("seduteMancanti").Value)
-        Dim data As DateTime = Convert.ToDateTime(DataGridView1.SelectedRows(0).Cells("data").Value)
+        ' The grid shows the date day-first, so it is read back by ConvertToDateTime's rules.
+        Dim data As DateTime = ConvertToDateTime(DataGridView1.SelectedRows(0).Cells("data").Value.ToString())
 
         ' Guarantees the stored count never drops below zero.
         If seduteMancanti <= 0 Then

@@ -12,8 +12,8 @@ Public Class whatsappsender
         Dim testoMessaggio As String = TextBox2.Text
 
         ' UrlEncode turns spaces into "+", so "Ciao a tutti" becomes "Ciao+a+tutti", which decodes
-        ' back to spaces.
-        Dim urlWhatsApp As String = "https://api.whatsapp.com/send?phone=" & numeroTelefono & "&text=" & HttpUtility.UrlEncode(testoMessaggio)
+        ' back to spaces. The number is encoded too, so its "+39" prefix stays a plus.
+        Dim urlWhatsApp As String = "https://api.whatsapp.com/send?phone=" & HttpUtility.UrlEncode(numeroTelefono) & "&text=" & HttpUtility.UrlEncode(testoMessaggio)
         Process.Start(urlWhatsApp)
     End Sub
 

@@ -79,13 +79,15 @@ Public Class AgendaTests
                End Sub)
     End Sub
 
-    ' Job 13: senza giorno e ora l'appuntamento non si aggiunge.
+    ' Job 13: senza cliente, trattamento, operatrice e cabina, o senza giorno e ora, l'appuntamento
+    ' non si aggiunge.
     <Fact>
     Public Sub AgendaSettimanaleSenzaGiornoNonAggiunge()
         Esegui(Sub()
                    Try
                        ScriviAnagrafiche("[]")
                        Dim c = ApriSettimana()
+                       Assert.Equal({"Seleziona cliente, trattamento, operatrice e cabina."}, Dialoghi(Sub() c.btnAggiungiAppuntamento.PerformClick()))
                        c.ComboBoxClient.SelectedIndex = 0
                        Scegli(c, -1, -1)
                        Assert.Equal({"Seleziona un giorno e un'ora validi."}, Dialoghi(Sub() c.btnAggiungiAppuntamento.PerformClick()))
@@ -102,9 +104,11 @@ Public Class AgendaTests
     End Function
 
     ' Regole della vista settimanale: riga dall'ora (9:00 -> 0, 9:30 -> 1, 18:00 -> 18), colonna dal giorno, colore dallo stato.
+    ' Le date dd/MM/yyyy si leggono così anche in una cultura che mette prima il mese.
     <Fact>
     Public Sub AgendaSettimanaleCasellaEColore()
         Esegui(Sub()
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
                    Try
                        ScriviAnagrafiche("[" & String.Join(",", Voce(Lunedi, "9:00", "attivo"), Voce(Lunedi.AddDays(1), "9:30", "mancato"),
                            Voce(Lunedi.AddDays(2), "18:00", "cancellato"), Voce(Lunedi.AddDays(3), "12:30", "terminato"), Voce(Lunedi.AddDays(6), "10:00", "altro")) & "]")
@@ -122,12 +126,14 @@ Public Class AgendaTests
     End Sub
 
     ' Job 14: la vista mensile mostra gli appuntamenti del mese corrente (colonna = giorno, riga = ora)
-    ' col colore dello stato (terminato, come lo scrive la vista settimanale, è completato), e non quelli di altri mesi.
+    ' col colore dello stato (terminato, come lo scrive la vista settimanale, è completato), e non quelli di altri mesi,
+    ' anche in una cultura che mette prima il mese.
     <Fact>
     Public Sub AgendaMensile()
         Dim primo As New Date(Date.Today.Year, Date.Today.Month, 1)
         Dim ultimo = primo.AddMonths(1).AddDays(-1)
         Esegui(Sub()
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
                    Try
                        ScriviDati("appuntamenti.json", "[" & String.Join(",", Voce(primo, "9:30", "completato"), Voce(primo.AddDays(1), "11:00", "attivo"),
                            Voce(primo.AddDays(14), "10:00", "Cancellato"), Voce(ultimo, "18:00", "in sospeso"), Voce(primo.AddDays(2), "12:00", "terminato"),

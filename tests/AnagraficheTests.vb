@@ -45,6 +45,9 @@ Public Class AnagraficheTests
         End Try
     End Sub
 
+    ' Una nota con una virgoletta sola (scritta \" nel file), virgole e parentesi torna intatta.
+    Private Const Nota As String = "Tubo da 3"", viso {bio}, [uso]"
+
     ' Job 9: Anagrafiche > Trattamenti.
     <Fact>
     Public Sub TrattamentiAggiornaAggiungeSalvaTutto()
@@ -59,6 +62,7 @@ Public Class AnagraficheTests
                        f.TextDurata.Text = "30"
                        f.TextPrezzo.Text = "20,00"
                        f.TextPunti.Text = "2"
+                       f.TextNote.Text = Nota
                        testi.AddRange(Dialoghi(Sub() f.btnAddUpdateTreatments.PerformClick()))
                        CancellaDati("treatments.json")
                        testi.AddRange(Dialoghi(Sub() f.btnSalvaTrattamenti.PerformClick()))
@@ -67,6 +71,7 @@ Public Class AnagraficheTests
             Dim trt = Json.Deserialize(Of List(Of prisaRex.Trattamento))(LeggiDati("treatments.json"))
             Assert.Equal({"Pulizia viso 60 45,50 4", "Manicure 30 20,00 2"},
                          trt.Select(Function(t) $"{t.NOME_TRATTAMENTO} {t.DURATA} {t.PREZZO} {t.PUNTI}"))
+            Assert.Equal(Nota, trt(1).NOTE)
         Finally
             CancellaDati("treatments.json")
         End Try
@@ -142,6 +147,7 @@ Public Class AnagraficheTests
                        f.ComboBoxTipo.SelectedItem = "Corpo"
                        f.TextPrezzo.Text = "15,00"
                        f.TextPunti.Text = "3"
+                       f.TextNote.Text = Nota
                        testi.AddRange(Dialoghi(Sub() f.btnAddUpdateProducts.PerformClick()))
                        CancellaDati("products.json")
                        testi.AddRange(Dialoghi(Sub() f.btnSalvaTrattamenti.PerformClick()))
@@ -152,8 +158,9 @@ Public Class AnagraficheTests
             Dim prod = Json.Deserialize(Of List(Of prisaRex.Prodotto))(LeggiDati("products.json"))
             Assert.Equal({"Crema viso Viso 22,50 5", "Olio corpo Corpo 15,00 3"},
                          prod.Select(Function(p) $"{p.NOME_PRODOTTO} {p.TIPOLOGIA} {p.PREZZO} {p.PUNTI}"))
+            Assert.Equal(Nota, prod(1).NOTE)
             ' Una riga del file per riga della griglia, celle separate da tabulazioni (qui mostrate come |).
-            Assert.Equal({"NOME PRODOTTO|TIPOLOGIA|PREZZO|NOTE|PUNTI", "Crema viso|Viso|22,50||5", "Olio corpo|Corpo|15,00||3"},
+            Assert.Equal({"NOME PRODOTTO|TIPOLOGIA|PREZZO|NOTE|PUNTI", "Crema viso|Viso|22,50||5", "Olio corpo|Corpo|15,00|" & Nota & "|3"},
                          IO.File.ReadAllLines(export).Take(3).Select(Function(r) r.Replace(vbTab, "|")))
         Finally
             CancellaDati("products.json", "product_types.json", "prodotti_test.xls")
@@ -173,36 +180,128 @@ Public Class AnagraficheTests
         CType(campo("openSaveButton"), Button).PerformClick()
     End Sub
 
-    ' Errore innocuo di ogni anagrafica: Aggiorna senza una riga selezionata dà il suo messaggio e
-    ' il file resta com'era.
+    ' Apre l'anagrafica del file come la apre il programma: dal menu di main, gestione_Prodotti
+    ' (che nessun menu apre) con Show.
+    Private Shared Function ApriSchermata(file As String) As Form
+        Select Case file
+            Case "operators.json" : Return Apri(Function(m) m.DipendentiToolStripMenuItem, Function() prisaRex.My.MyProject.Forms.gestione_Operatori)
+            Case "treatments.json" : Return Apri(Function(m) m.TrattamentiToolStripMenuItem1, Function() prisaRex.My.MyProject.Forms.gestione_Trattamenti)
+            Case "packages.json" : Return Apri(Function(m) m.PacchettiToolStripMenuItem1, Function() prisaRex.My.MyProject.Forms.gestione_Pacchetti)
+            Case "cabins.json" : Return Apri(Function(m) m.CabineToolStripMenuItem, Function() prisaRex.My.MyProject.Forms.gestione_Cabine)
+        End Select
+        prisaRex.My.MyProject.Forms.gestione_Prodotti.Show()
+        Return prisaRex.My.MyProject.Forms.gestione_Prodotti
+    End Function
+
+    Private Shared Function Controlli(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Controlli(x)))
+    End Function
+
+    Private Shared Function Controllo(Of T As Control)(f As Form, nome As String) As T
+        Return Controlli(f).OfType(Of T)().Single(Function(x) x.Name = nome)
+    End Function
+
+    Private Shared Function Griglia(f As Form) As DataGridView
+        Return Controlli(f).OfType(Of DataGridView)().Single()
+    End Function
+
+    Private Const Anagrafiche = "operators.json|treatments.json|packages.json|cabins.json|products.json"
+
+    ' Errore innocuo di ogni anagrafica: Aggiorna senza una riga selezionata, o con la riga nuova
+    ' (vuota) selezionata, dà il suo messaggio, e così dare alla seconda voce il nome della prima
+    ' (trattamenti, pacchetti, prodotti) o un nome vuoto (trattamenti); il file resta com'era. Una
+    ' riga letta dal file con campi mancanti si seleziona.
     <Fact>
     Public Sub AggiornaSenzaRigaSelezionataNonCambiaNulla()
-        Dim casi As New List(Of (file As String, json As String, messaggio As String, apri As Func(Of Form))) From {
+        Dim casi As New List(Of (file As String, json As String, messaggio As String, rifiuti As String())) From {
             ("operators.json", "[{""NOMINATIVO"":""Bianca Verdi"",""NOME"":""Bianca"",""COGNOME"":""Verdi"",""TELEFONO"":"""",""RUOLO"":""Estetista"",""NOTE"":""""}]",
-             "Seleziona un Operatore da aggiornare.", Function() Apri(Function(m) m.DipendentiToolStripMenuItem, Function() prisaRex.My.MyProject.Forms.gestione_Operatori)),
-            ("treatments.json", "[{""NOME_TRATTAMENTO"":""Pulizia viso""}]", "Seleziona un Trattamento da aggiornare.",
-             Function() Apri(Function(m) m.TrattamentiToolStripMenuItem1, Function() prisaRex.My.MyProject.Forms.gestione_Trattamenti)),
-            ("packages.json", "[{""NOME_PACCHETTO"":""5 Pulizie viso""}]", "Seleziona un Pacchetto da aggiornare.",
-             Function() Apri(Function(m) m.PacchettiToolStripMenuItem1, Function() prisaRex.My.MyProject.Forms.gestione_Pacchetti)),
-            ("cabins.json", "[{""NOME"":""Cabina 1"",""NOTE"":""""}]", "Seleziona una Cabina da aggiornare.",
-             Function() Apri(Function(m) m.CabineToolStripMenuItem, Function() prisaRex.My.MyProject.Forms.gestione_Cabine)),
-            ("products.json", "[{""NOME_PRODOTTO"":""Crema viso"",""TIPOLOGIA"":""Viso""}]", "Seleziona un prodotto da aggiornare.",
-             Function()
-                 prisaRex.My.MyProject.Forms.gestione_Prodotti.Show()
-                 Return prisaRex.My.MyProject.Forms.gestione_Prodotti
-             End Function)}
+             "Seleziona un Operatore da aggiornare.", {}),
+            ("treatments.json", "[{""NOME_TRATTAMENTO"":""Pulizia viso""},{""NOME_TRATTAMENTO"":""Manicure""}]", "Seleziona un Trattamento da aggiornare.",
+             {"Un trattamento con questo nome esiste già.", "Nome Trattamento obbligatorio."}),
+            ("packages.json", "[{""NOME_PACCHETTO"":""Pulizia viso""},{""NOME_PACCHETTO"":""Manicure""}]", "Seleziona un Pacchetto da aggiornare.",
+             {"Un Pacchetto con questo nome esiste già."}),
+            ("cabins.json", "[{""NOME"":""Cabina 1""}]", "Seleziona una Cabina da aggiornare.", {}),
+            ("products.json", "[{""NOME_PRODOTTO"":""Pulizia viso"",""TIPOLOGIA"":""Viso""},{""NOME_PRODOTTO"":""Manicure"",""TIPOLOGIA"":""Viso""}]",
+             "Seleziona un prodotto da aggiornare.", {"Un prodotto con questo nome esiste già."})}
         ScriviDati("product_types.json", "[{""TIPOLOGIA"":""Viso""}]")
         Try
             For Each c In casi
                 ScriviDati(c.file, c.json)
                 Esegui(Sub()
-                           Dim aggiorna = CType(c.apri().Controls.Find("btnAggiorna", True).Single(), Button)
-                           Assert.Equal({c.messaggio}, Dialoghi(Sub() aggiorna.PerformClick()))
+                           Dim f = ApriSchermata(c.file)
+                           Dim aggiorna = Controllo(Of Button)(f, "btnAggiorna")
+                           Dim testi = Dialoghi(Sub() aggiorna.PerformClick())
+                           Dim g = Griglia(f)
+                           g.Rows(0).Selected = True
+                           g.ClearSelection()
+                           g.Rows(g.Rows.Count - 1).Selected = True
+                           testi.AddRange(Dialoghi(Sub() aggiorna.PerformClick()))
+                           g.ClearSelection()
+                           g.Rows(1).Selected = True
+                           For Each nome In {"Pulizia viso", ""}.Take(c.rifiuti.Length)
+                               Controllo(Of TextBox)(f, "TextNome").Text = nome
+                               testi.AddRange(Dialoghi(Sub() aggiorna.PerformClick()))
+                           Next
+                           Assert.Equal({c.messaggio, c.messaggio}.Concat(c.rifiuti), testi)
                        End Sub)
                 Assert.Equal(c.json, LeggiDati(c.file))
             Next
         Finally
-            CancellaDati("operators.json", "treatments.json", "packages.json", "cabins.json", "products.json", "product_types.json")
+            CancellaDati(Anagrafiche.Split("|"c).Concat({"product_types.json"}).ToArray())
+        End Try
+    End Sub
+
+    ' Al primo avvio, senza il file, l'anagrafica dice che manca; la prima voce aggiunta lo crea.
+    <Fact>
+    Public Sub PrimoAvvioSenzaFileAggiungeLaPrimaVoce()
+        ScriviDati("product_types.json", "[{""TIPOLOGIA"":""Viso""}]")
+        Try
+            For Each file In Anagrafiche.Split("|"c)
+                CancellaDati(file)
+                Esegui(Sub()
+                           Dim f As Form = Nothing
+                           Assert.Equal({"Il file " & file & " non è stato trovato."}, Dialoghi(Sub() f = ApriSchermata(file)))
+                           For Each campo In Controlli(f).Where(Function(x) {"TextNome", "TextBox1", "TextCognome", "TextRuolo"}.Contains(x.Name) OrElse x.Name.StartsWith("TextData"))
+                               campo.Text = If(campo.Name.StartsWith("TextData"), "01/03/2024", "Prima")
+                           Next
+                           Dialoghi(Sub() Controlli(f).OfType(Of Button)().Single(Function(b) b.Name.StartsWith("btnAddUpdate")).PerformClick())
+                       End Sub)
+                Assert.Single(Json.Deserialize(Of List(Of Dictionary(Of String, Object)))(LeggiDati(file)))
+            Next
+        Finally
+            CancellaDati(Anagrafiche.Split("|"c).Concat({"product_types.json"}).ToArray())
+        End Try
+    End Sub
+
+    ' Dipendenti: fra due omonimi con ruoli diversi Aggiorna cambia quello selezionato; con una data
+    ' non valida Aggiorna e Aggiungi danno il loro messaggio e non cambiano nulla.
+    <Fact>
+    Public Sub DipendentiOmonimiEDateNonValide()
+        ScriviDati("operators.json", "[{""NOMINATIVO"":""Anna Rossi"",""NOME"":""Anna"",""COGNOME"":""Rossi"",""TELEFONO"":"""",""RUOLO"":""Estetista"",""DATA_ASSUNZIONE"":""\/Date(1704067200000)\/"",""DATA_SCADENZA"":""\/Date(1735689600000)\/"",""NOTE"":""""}," &
+                   "{""NOMINATIVO"":""Anna Rossi"",""NOME"":""Anna"",""COGNOME"":""Rossi"",""TELEFONO"":"""",""RUOLO"":""Massaggiatrice"",""DATA_ASSUNZIONE"":""\/Date(1704067200000)\/"",""DATA_SCADENZA"":""\/Date(1735689600000)\/"",""NOTE"":""""}]")
+        Try
+            Esegui(Sub()
+                       Dim f = CType(ApriSchermata("operators.json"), prisaRex.gestione_Operatori)
+                       f.DataGridViewOperators.Rows(1).Selected = True
+                       f.TextTelefono.Text = "3331234567"
+                       f.TextDataScadenza.Text = "31/02/2025"
+                       Dim testi = Dialoghi(Sub() f.btnAggiorna.PerformClick())
+                       testi.AddRange(Dialoghi(Sub() f.btnSalvaOperatori.PerformClick()))
+                       Assert.DoesNotContain("3331234567", LeggiDati("operators.json"))
+                       f.TextDataScadenza.Text = "28/02/2025"
+                       testi.AddRange(Dialoghi(Sub() f.btnAggiorna.PerformClick()))
+                       f.TextNome.Text = "Bianca"
+                       f.TextCognome.Text = "Verdi"
+                       f.TextRuolo.Text = "Estetista"
+                       f.TextDataScadenza.Text = "28/02/2025"
+                       testi.AddRange(Dialoghi(Sub() f.btnAddUpdateOperators.PerformClick()))
+                       Assert.Equal({"Date di assunzione e scadenza non valide.", SalvatiOperatori, SalvatiOperatori, "Operatore aggiornato con successo.",
+                                     "Date di assunzione e scadenza non valide."}, testi)
+                   End Sub)
+            Dim ops = Json.Deserialize(Of List(Of prisaRex.Operatore))(LeggiDati("operators.json"))
+            Assert.Equal({"Anna Rossi Estetista ", "Anna Rossi Massaggiatrice 3331234567"}, ops.Select(Function(o) $"{o.NOMINATIVO} {o.RUOLO} {o.TELEFONO}"))
+        Finally
+            CancellaDati("operators.json")
         End Try
     End Sub
 End Class

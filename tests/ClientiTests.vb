@@ -86,8 +86,8 @@ Public Class ClientiTests
         End Try
     End Sub
 
-    ' Job 2: Compleanni elenca chi compie gli anni da domani a fra 7 giorni compresi; ieri, oggi
-    ' (già passato l'istante di mezzanotte) e fra 8 giorni restano fuori.
+    ' Job 2: Compleanni elenca chi compie gli anni da oggi a fra 7 giorni compresi; ieri e fra 8
+    ' giorni restano fuori.
     <Fact>
     Public Sub CompleanniDeiProssimiSetteGiorni()
         ScriviClienti({-1, 0, 1, 7, 8}.Select(Function(g) New prisaRex.Client With {.NOMINATIVO = "C" & g, .DATA_NASCITA = Nascita(g)}))
@@ -96,7 +96,7 @@ Public Class ClientiTests
                        Dim principale = prisaRex.My.MyProject.Forms.main
                        principale.Show()
                        principale.btnBirthdays.PerformClick()
-                       Assert.Equal({"C1", "C7"}, Nomi(principale.ListView1))
+                       Assert.Equal({"C0", "C1", "C7"}, Nomi(principale.ListView1))
                    End Sub)
         Finally
             CancellaDati("clients.json")

@@ -87,11 +87,12 @@ Public Class VenditeTests
         End Try
     End Sub
 
-    ' Job 5: i pacchetti del solo cliente; Scala seduta toglie una seduta; senza riga selezionata o
-    ' con 0 sedute c'è il messaggio e il file resta com'è.
+    ' Job 5: i pacchetti del solo cliente; Scala seduta toglie una seduta, anche dove la data
+    ' mostrata (20/01/2025) si legge col mese prima; senza riga selezionata o con 0 sedute c'è il
+    ' messaggio e il file resta com'è.
     <Fact>
     Public Sub PacchettiClienteScalaSeduta()
-        Dati("situazione_pacchetti.json", "[{'ID_PACCHETTO':'1','NOME_PACCHETTO':'Massaggi x5','CLIENTE':'Anna Rossi','SEDUTE_MANCANTI':2,'DATA':'\/Date(1736467200000)\/'}," &
+        Dati("situazione_pacchetti.json", "[{'ID_PACCHETTO':'1','NOME_PACCHETTO':'Massaggi x5','CLIENTE':'Anna Rossi','SEDUTE_MANCANTI':2,'DATA':'\/Date(1737331200000)\/'}," &
              "{'ID_PACCHETTO':'2','NOME_PACCHETTO':'Viso x3','CLIENTE':'Anna Rossi','SEDUTE_MANCANTI':0,'DATA':'\/Date(1736467200000)\/'}," &
              "{'ID_PACCHETTO':'3','NOME_PACCHETTO':'Massaggi x5','CLIENTE':'Marco Verdi','SEDUTE_MANCANTI':4,'DATA':'\/Date(1736467200000)\/'}]")
         Try
@@ -111,6 +112,7 @@ Public Class VenditeTests
 
                        f.DataGridView1.ClearSelection()
                        f.DataGridView1.Rows(0).Selected = True
+                       Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
                        Assert.Equal({"Seduta scalata con successo."}, Dialoghi(Sub() f.btnScalaSeduta.PerformClick()))
                        Assert.Equal({1, 0, 4}, Leggi(Of prisaRex.Pacchetto)("situazione_pacchetti.json").Select(Function(p) p.SEDUTE_MANCANTI))
                    End Sub)

@@ -1,4 +1,4 @@
-' Stand-in for the SMTP server smtp.google.com:465, which can't be reached from here; stubs/start
+' Stand-in for the SMTP server smtp.google.com:587, which can't be reached from here; stubs/start
 ' maps the name to 127.0.0.1. It speaks what mailsend's SmtpClient uses: greeting, EHLO, STARTTLS
 ' (TLS 1.0 included: Mono's SmtpClient asks for it), AUTH LOGIN/PLAIN, MAIL, RCPT, DATA, QUIT.
 ' Each message received is written as it came (headers and body) to /tmp/smtp-stub/*.eml.
@@ -20,9 +20,9 @@ Module Smtp
     Sub Main(args As String())
         certificato = New X509Certificate2(args(0), "")
         Directory.CreateDirectory(Cartella)
-        Dim server As New TcpListener(IPAddress.Loopback, 465)
+        Dim server As New TcpListener(IPAddress.Loopback, 587)
         server.Start()
-        Console.WriteLine("smtp.google.com stand-in on 127.0.0.1:465, messages in " & Cartella)
+        Console.WriteLine("smtp.google.com stand-in on 127.0.0.1:587, messages in " & Cartella)
         Do
             Dim client As TcpClient = server.AcceptTcpClient()
             Dim t As New Thread(Sub() Servi(client))
