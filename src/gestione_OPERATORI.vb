@@ -122,11 +122,12 @@ Public Class gestione_Operatori
 
         ' Everything is checked before a field changes, so a refused update leaves the operator
         ' as it was.
+        Dim nominativo As String = TextNome.Text & " " & TextCognome.Text
         If String.IsNullOrWhiteSpace(TextNome.Text) OrElse String.IsNullOrWhiteSpace(TextCognome.Text) OrElse String.IsNullOrWhiteSpace(TextRuolo.Text) Then
             MessageBox.Show("Nome, cognome e ruolo sono obbligatori.")
             Return
         End If
-        If (TextNome.Text & " " & TextCognome.Text <> op.NOMINATIVO OrElse TextRuolo.Text <> op.RUOLO) AndAlso CheckOperatorExists(TextNome.Text & " " & TextCognome.Text, TextRuolo.Text) Then
+        If (nominativo <> op.NOMINATIVO OrElse TextRuolo.Text <> op.RUOLO) AndAlso CheckOperatorExists(nominativo, TextRuolo.Text) Then
             MessageBox.Show("Un Operatore con questo nome e ruolo esiste già.")
             Return
         End If
@@ -138,7 +139,7 @@ Public Class gestione_Operatori
 
         ' NOMINATIVO is rebuilt, and SetValues below writes it back into the grid so the next
         ' lookup by the Nominativo cell still finds this operator.
-        op.NOMINATIVO = TextNome.Text & " " & TextCognome.Text
+        op.NOMINATIVO = nominativo
 
         op.NOME = TextNome.Text
         op.COGNOME = TextCognome.Text

@@ -43,7 +43,6 @@ Public Class mailsend
         Try
             mailMessage = New MailMessage()
             mailMessage.From = New MailAddress(TextBoxEmail.Text)
-            mailMessage.To.Clear()
             mailMessage.To.Add(TextBoxclientemail.Text)
             mailMessage.Subject = TextBoxSubject.Text
             mailMessage.Body = TextBoxBody.Text

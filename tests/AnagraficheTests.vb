@@ -205,7 +205,7 @@ Public Class AnagraficheTests
         Return Controlli(f).OfType(Of DataGridView)().Single()
     End Function
 
-    Private Const Anagrafiche = "operators.json|treatments.json|packages.json|cabins.json|products.json"
+    Private Shared ReadOnly Anagrafiche As String() = {"operators.json", "treatments.json", "packages.json", "cabins.json", "products.json"}
 
     ' Errore innocuo di ogni anagrafica: Aggiorna senza una riga selezionata, o con la riga nuova
     ' (vuota) selezionata, dà il suo messaggio, e così dare alla seconda voce il nome della prima
@@ -247,7 +247,7 @@ Public Class AnagraficheTests
                 Assert.Equal(c.json, LeggiDati(c.file))
             Next
         Finally
-            CancellaDati(Anagrafiche.Split("|"c).Concat({"product_types.json"}).ToArray())
+            CancellaDati(Anagrafiche.Append("product_types.json").ToArray())
         End Try
     End Sub
 
@@ -256,7 +256,7 @@ Public Class AnagraficheTests
     Public Sub PrimoAvvioSenzaFileAggiungeLaPrimaVoce()
         ScriviDati("product_types.json", "[{""TIPOLOGIA"":""Viso""}]")
         Try
-            For Each file In Anagrafiche.Split("|"c)
+            For Each file In Anagrafiche
                 CancellaDati(file)
                 Esegui(Sub()
                            Dim f As Form = Nothing
@@ -269,7 +269,7 @@ Public Class AnagraficheTests
                 Assert.Single(Json.Deserialize(Of List(Of Dictionary(Of String, Object)))(LeggiDati(file)))
             Next
         Finally
-            CancellaDati(Anagrafiche.Split("|"c).Concat({"product_types.json"}).ToArray())
+            CancellaDati(Anagrafiche.Append("product_types.json").ToArray())
         End Try
     End Sub
 
