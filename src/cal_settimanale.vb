@@ -9,7 +9,7 @@ Public Class cal_settimanale
     Private currentDate As DateTime
     Private appuntamentiList As New List(Of Appuntamento)
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub cal_settimanale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Inizializza la data corrente al lunedi della settimana
         If DateTime.Now.DayOfWeek = DayOfWeek.Sunday Then
             ' DayOfWeek.Sunday is 0, so the general formula would step one day forward; going back

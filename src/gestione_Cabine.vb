@@ -44,7 +44,7 @@ Public Class gestione_Cabine
     End Sub
 #End Region
 
-    Private Sub btnSalvaOperatori_Click(sender As System.Object, e As System.EventArgs) Handles btnSalvaCabine.Click
+    Private Sub btnSalvaCabine_Click(sender As System.Object, e As System.EventArgs) Handles btnSalvaCabine.Click
         SalvaCabine()
     End Sub
 

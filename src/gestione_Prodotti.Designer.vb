@@ -30,7 +30,7 @@ Partial Class gestione_Prodotti
         Me.Label9 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.TextPunti = New System.Windows.Forms.TextBox()
-        Me.btnSalvaTrattamenti = New System.Windows.Forms.Button()
+        Me.btnSalvaProdotti = New System.Windows.Forms.Button()
         Me.btnAggiorna = New System.Windows.Forms.Button()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -51,7 +51,7 @@ Partial Class gestione_Prodotti
         Me.GroupBox1.Controls.Add(Me.Label9)
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.TextPunti)
-        Me.GroupBox1.Controls.Add(Me.btnSalvaTrattamenti)
+        Me.GroupBox1.Controls.Add(Me.btnSalvaProdotti)
         Me.GroupBox1.Controls.Add(Me.btnAggiorna)
         Me.GroupBox1.Controls.Add(Me.Label3)
         Me.GroupBox1.Controls.Add(Me.Label2)
@@ -126,17 +126,17 @@ Partial Class gestione_Prodotti
         Me.TextPunti.Size = New System.Drawing.Size(50, 23)
         Me.TextPunti.TabIndex = 21
         '
-        'btnSalvaTrattamenti
+        'btnSalvaProdotti
         '
-        Me.btnSalvaTrattamenti.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.btnSalvaTrattamenti.Font = New System.Drawing.Font("Candara Light", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSalvaTrattamenti.Location = New System.Drawing.Point(253, 91)
-        Me.btnSalvaTrattamenti.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
-        Me.btnSalvaTrattamenti.Name = "btnSalvaTrattamenti"
-        Me.btnSalvaTrattamenti.Size = New System.Drawing.Size(117, 37)
-        Me.btnSalvaTrattamenti.TabIndex = 20
-        Me.btnSalvaTrattamenti.Text = "Salva Tutto"
-        Me.btnSalvaTrattamenti.UseVisualStyleBackColor = True
+        Me.btnSalvaProdotti.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btnSalvaProdotti.Font = New System.Drawing.Font("Candara Light", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSalvaProdotti.Location = New System.Drawing.Point(253, 91)
+        Me.btnSalvaProdotti.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
+        Me.btnSalvaProdotti.Name = "btnSalvaProdotti"
+        Me.btnSalvaProdotti.Size = New System.Drawing.Size(117, 37)
+        Me.btnSalvaProdotti.TabIndex = 20
+        Me.btnSalvaProdotti.Text = "Salva Tutto"
+        Me.btnSalvaProdotti.UseVisualStyleBackColor = True
         '
         'btnAggiorna
         '
@@ -248,7 +248,7 @@ Partial Class gestione_Prodotti
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents TextPunti As System.Windows.Forms.TextBox
-    Friend WithEvents btnSalvaTrattamenti As System.Windows.Forms.Button
+    Friend WithEvents btnSalvaProdotti As System.Windows.Forms.Button
     Friend WithEvents btnAggiorna As System.Windows.Forms.Button
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label

@@ -15,11 +15,11 @@ Public Class gestione_Prodotti
     Private Sub gestione_Prodotti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Types are loaded first so the combo already has its items when a selected row sets
         ' SelectedItem.
-        PopolaComboBoxProducts()
+        PopolaComboBoxTipo()
         CaricaProdotti()
     End Sub
 
-    Private Sub PopolaComboBoxProducts()
+    Private Sub PopolaComboBoxTipo()
         Dim jsonFilePath As String = IO.Path.Combine(Application.StartupPath, "product_types.json")
 
         If Not File.Exists(jsonFilePath) Then
@@ -30,11 +30,11 @@ Public Class gestione_Prodotti
         Dim json As String = File.ReadAllText(jsonFilePath)
         Dim serializer As New JavaScriptSerializer()
         ' Only TIPOLOGIA is read from each entry in the types file.
-        Dim trattamenti As List(Of Prodotto) = serializer.Deserialize(Of List(Of Prodotto))(json)
+        Dim tipologie As List(Of Prodotto) = serializer.Deserialize(Of List(Of Prodotto))(json)
 
         ComboBoxTipo.Items.Clear()
-        For Each tratt As Prodotto In trattamenti
-            ComboBoxTipo.Items.Add(tratt.TIPOLOGIA)
+        For Each tipo As Prodotto In tipologie
+            ComboBoxTipo.Items.Add(tipo.TIPOLOGIA)
         Next
     End Sub
     Private Sub CaricaProdotti()
@@ -59,10 +59,10 @@ Public Class gestione_Prodotti
         ' This replaces the in-memory list entirely with the contents of the file.
         productsList = DeserializeProducts(json)
 
-        For Each tratt As Prodotto In productsList
+        For Each prod As Prodotto In productsList
             ' The values must be in the same order as the columns added above. Other methods read
             ' the cells back by these column names.
-            Dim row As String() = {tratt.NOME_PRODOTTO, tratt.TIPOLOGIA, tratt.PREZZO, tratt.NOTE, tratt.PUNTI}
+            Dim row As String() = {prod.NOME_PRODOTTO, prod.TIPOLOGIA, prod.PREZZO, prod.NOTE, prod.PUNTI}
             DataGridView1.Rows.Add(row)
         Next
 
@@ -108,7 +108,7 @@ Public Class gestione_Prodotti
     Private Function CheckProductExists(nomeProdotto As String) As Boolean
         ' This is an exact match on the name. Adding a product relies on it to keep names unique,
         ' and the update lookup depends on that.
-        Return productsList.Any(Function(trt) trt.NOME_PRODOTTO = nomeProdotto)
+        Return productsList.Any(Function(prod) prod.NOME_PRODOTTO = nomeProdotto)
     End Function
 
     Private Sub ClearTextBoxes()
@@ -128,7 +128,7 @@ Public Class gestione_Prodotti
         Dim selectedRow As DataGridViewRow = DataGridView1.SelectedRows(0)
         ' The product is found by the name still in the grid row, before SetValues below
         ' overwrites it. First throws if no product has that name.
-        Dim prodotto As Prodotto = productsList.First(Function(trt) trt.NOME_PRODOTTO = selectedRow.Cells("NomeProdotto").Value.ToString())
+        Dim prodotto As Prodotto = productsList.First(Function(prod) prod.NOME_PRODOTTO = selectedRow.Cells("NomeProdotto").Value.ToString())
         ' The name stays mandatory and unique, as when adding, so later lookups find this product.
         If String.IsNullOrWhiteSpace(TextNome.Text) Then
             MessageBox.Show("Nome Prodotto obbligatorio.")
@@ -154,7 +154,7 @@ Public Class gestione_Prodotti
         MessageBox.Show("Prodotto aggiornato con successo.")
     End Sub
 
-    Private Sub btnSalvaTrattamenti_Click(sender As System.Object, e As System.EventArgs) Handles btnSalvaTrattamenti.Click
+    Private Sub btnSalvaProdotti_Click(sender As System.Object, e As System.EventArgs) Handles btnSalvaProdotti.Click
         SalvaProdotti()
     End Sub
     Private Sub SalvaProdotti()
@@ -207,9 +207,9 @@ Public Class gestione_Prodotti
 
         Return sb.ToString()
     End Function
-    Private Function SerializeProducts(trtList As List(Of Prodotto)) As String
+    Private Function SerializeProducts(prodList As List(Of Prodotto)) As String
         Dim serializer As New JavaScriptSerializer()
-        Return serializer.Serialize(trtList)
+        Return serializer.Serialize(prodList)
     End Function
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
         If DataGridView1.SelectedRows.Count > 0 Then

@@ -8,7 +8,7 @@ Public Class incassi_Settimana_Prodotti
     ''' The grid row the next printed page starts from; Rows.Count when only the total is left.
     ''' </summary>
     Private rigaStampa As Integer
-    Private Sub incassi_Settimana_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub incassi_Settimana_Prodotti_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CaricaVenditeSettimanaCorrente()
     End Sub
 

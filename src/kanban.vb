@@ -20,7 +20,7 @@ Public Class kanban
     ''' The counters are set after loading because the loader fills the list boxes without touching
     ''' Label8 to Label11.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub kanban_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Caricare le note dal file all'avvio
         LoadNotesFromJSON()
 
@@ -314,33 +314,33 @@ Public Class kanban
                 Dim elements As String() = line.Split(",")
 
                 ' Estrai le informazioni dalla prima coppia chiave-valore
-                Dim valore1 As String = elements.First(Function(s) s.Contains("Id")).Split(":").Last().Trim()
+                Dim id As String = elements.First(Function(s) s.Contains("Id")).Split(":").Last().Trim()
 
                 ' Estrai le informazioni dalla seconda coppia chiave-valore
-                Dim valore2 As String = elements.First(Function(s) s.Contains("Testo")).Split(":").Last().Trim()
+                Dim testo As String = elements.First(Function(s) s.Contains("Testo")).Split(":").Last().Trim()
 
                 ' Estrai le informazioni dalla terza coppia chiave-valore
-                Dim valore3 As Integer = Convert.ToInt32(elements.First(Function(s) s.Contains("Priorità")).Split(":").Last().Trim())
+                Dim priorita As Integer = Convert.ToInt32(elements.First(Function(s) s.Contains("Priorità")).Split(":").Last().Trim())
 
                 ' Estrai le informazioni dalla quarta coppia chiave-valore
-                Dim valore4 As String = elements.First(Function(s) s.Contains("Column")).Split(":").Last().Trim()
+                Dim colonna As String = elements.First(Function(s) s.Contains("Column")).Split(":").Last().Trim()
 
                 ' Estrai le informazioni dalla quinta coppia chiave-valore
-                Dim valore5 As String = elements.First(Function(s) s.Contains("Status")).Split(":").Last().Trim()
+                Dim status As String = elements.First(Function(s) s.Contains("Status")).Split(":").Last().Trim()
 
                 ' Estrai le informazioni dalla sesta coppia chiave-valore
-                Dim valore6 As String = elements.First(Function(s) s.Contains("Creation")).Substring(10).Trim()
+                Dim creazione As String = elements.First(Function(s) s.Contains("Creation")).Substring(10).Trim()
 
                 ' Verifica se lo status della nota è attivo
-                If valore5 = "Active" Then
+                If status = "Active" Then
                     ' Crea l'oggetto nota e inizializza le proprietà con i valori estratti
                     Dim loadedNote As New Nota() With {
-                        .Id = valore1,
-                        .Testo = valore2,
-                        .Priorità = valore3,
-                        .Column = valore4,
-                        .Status = valore5,
-                        .Timestamp = valore6
+                        .Id = id,
+                        .Testo = testo,
+                        .Priorità = priorita,
+                        .Column = colonna,
+                        .Status = status,
+                        .Timestamp = creazione
                     }
 
                     ' Aggiungi l'oggetto nota alla colonna corrispondente

@@ -34,7 +34,7 @@ Partial Class main
         Me.SetupAttivitàToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AgendaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AppuntamentiSettimanaliToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.VistaMensileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.RicercaPerDataToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.VenditeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -138,7 +138,7 @@ Partial Class main
         '
         'AgendaToolStripMenuItem
         '
-        Me.AgendaToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AppuntamentiSettimanaliToolStripMenuItem, Me.AToolStripMenuItem, Me.ToolStripSeparator1, Me.RicercaPerDataToolStripMenuItem})
+        Me.AgendaToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AppuntamentiSettimanaliToolStripMenuItem, Me.VistaMensileToolStripMenuItem, Me.ToolStripSeparator1, Me.RicercaPerDataToolStripMenuItem})
         Me.AgendaToolStripMenuItem.Name = "AgendaToolStripMenuItem"
         Me.AgendaToolStripMenuItem.Size = New System.Drawing.Size(68, 22)
         Me.AgendaToolStripMenuItem.Text = "Agenda"
@@ -149,11 +149,11 @@ Partial Class main
         Me.AppuntamentiSettimanaliToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
         Me.AppuntamentiSettimanaliToolStripMenuItem.Text = "Vista settimanale"
         '
-        'AToolStripMenuItem
+        'VistaMensileToolStripMenuItem
         '
-        Me.AToolStripMenuItem.Name = "AToolStripMenuItem"
-        Me.AToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
-        Me.AToolStripMenuItem.Text = "Vista mensile"
+        Me.VistaMensileToolStripMenuItem.Name = "VistaMensileToolStripMenuItem"
+        Me.VistaMensileToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
+        Me.VistaMensileToolStripMenuItem.Text = "Vista mensile"
         '
         'ToolStripSeparator1
         '
@@ -567,7 +567,7 @@ Partial Class main
     Friend WithEvents AnagraficheToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AgendaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AppuntamentiSettimanaliToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VistaMensileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClientiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CabineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DipendentiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

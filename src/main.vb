@@ -58,7 +58,7 @@ Public Class main
         setup.Show()
     End Sub
 
-    Private Sub AToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AToolStripMenuItem.Click
+    Private Sub VistaMensileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VistaMensileToolStripMenuItem.Click
         cal_mensile.Show()
     End Sub
 

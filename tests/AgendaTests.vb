@@ -138,7 +138,7 @@ Public Class AgendaTests
                        ScriviDati("appuntamenti.json", "[" & String.Join(",", Voce(primo, "9:30", "completato"), Voce(primo.AddDays(1), "11:00", "attivo"),
                            Voce(primo.AddDays(14), "10:00", "Cancellato"), Voce(ultimo, "18:00", "in sospeso"), Voce(primo.AddDays(2), "12:00", "terminato"),
                            Voce(primo.AddMonths(1), "9:00", "attivo"), Voce(primo.AddMonths(-1), "9:00", "attivo")) & "]")
-                       prisaRex.My.MyProject.Forms.main.AToolStripMenuItem.PerformClick()
+                       prisaRex.My.MyProject.Forms.main.VistaMensileToolStripMenuItem.PerformClick()
                        Dim g = prisaRex.My.MyProject.Forms.cal_mensile.DataGridView1
                        For Each atteso In {Tuple.Create(1, 0, "completato", Color.LightGreen), Tuple.Create(4, 1, "attivo", Color.Plum),
                                            Tuple.Create(2, 14, "Cancellato", Color.LightCoral), Tuple.Create(18, ultimo.Day - 1, "in sospeso", Color.Yellow),

@@ -150,7 +150,7 @@ Public Class AnagraficheTests
                        f.TextNote.Text = Nota
                        testi.AddRange(Dialoghi(Sub() f.btnAddUpdateProducts.PerformClick()))
                        CancellaDati("products.json")
-                       testi.AddRange(Dialoghi(Sub() f.btnSalvaTrattamenti.PerformClick()))
+                       testi.AddRange(Dialoghi(Sub() f.btnSalvaProdotti.PerformClick()))
                        Assert.Equal("Prodotti salvati con successo nel file JSON.", testi.Last())
                        Assert.Equal({"Salva il file Excel", "Esportazione completata con successo!"},
                                     Dialoghi(Sub() f.btnExport.PerformClick(), Sub(d) RispondiSalva(d, export)))
