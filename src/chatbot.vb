@@ -64,8 +64,6 @@ Public Class chatbot
     End Sub
 
     Private Sub chatbot_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Dim reader As New System.Configuration.AppSettingsReader()
-
         ' Reload drops any unsaved in-memory setting values before the key is read.
         My.Settings.Reload()
         If My.Settings.apikey <> "" Then
@@ -92,7 +90,7 @@ Public Class chatbot
         })
 
         ' This setting is process-wide and affects every later connection, not just this request.
-        ServicePointManager.SecurityProtocol = CType(768, SecurityProtocolType) Or CType(3072, SecurityProtocolType)
+        ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12
         Dim strUrl As String = "https://api.openai.com/v1/chat/completions"
 
         Dim Http As System.Net.HttpWebRequest = DirectCast(WebRequest.Create(strUrl), HttpWebRequest)
@@ -138,15 +136,9 @@ Public Class chatbot
     End Function
 
     Private Function BuildRequestBody() As String
-        Dim messages As New List(Of Dictionary(Of String, String))
-
-        messages.AddRange(chatHistory)
-
         ' The serializer escapes the content, e.g. [{"role":"user","content":"Ciao"}].
-        Dim requestBody As String = "{ ""model"": ""gpt-4o-mini"", ""max_tokens"": 8192, ""temperature"": 0.1, ""messages"": " &
-                                    New JavaScriptSerializer().Serialize(messages) & " }"
-
-        Return requestBody
+        Return "{ ""model"": ""gpt-4o-mini"", ""max_tokens"": 8192, ""temperature"": 0.1, ""messages"": " &
+               New JavaScriptSerializer().Serialize(chatHistory) & " }"
     End Function
 
     Private Function PadQuotes(ByVal s As String) As String

@@ -153,7 +153,7 @@ Public Class gestione_Trattamenti
                 ' An empty "[]" comes out as "[", an indented blank line and "]", which is still
                 ' valid JSON.
                 If c = "{"c Or c = "["c Then
-                    stringBuilder.AppendLine(CStr(c))
+                    stringBuilder.AppendLine(c)
                     indentLevel += 4
                     stringBuilder.Append(New String(" "c, indentLevel))
                 ElseIf c = "}"c Or c = "]"c Then

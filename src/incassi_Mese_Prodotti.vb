@@ -46,7 +46,6 @@ Public Class incassi_Mese_Prodotti
             Next
 
 
-            Dim startDate = DateTime.Now
             Dim totaleMese As Decimal = 0
 
             For Each vendita In venditeList
@@ -203,9 +202,8 @@ Public Class incassi_Mese_Prodotti
             End If
             If Not e.HasMorePages Then
                 ' Stampa il riepilogo totale dell'incasso mensile
-                Dim totalText As String = Label1.Text
                 yPos += lineHeight
-                g.DrawString(totalText, fontTitle, Brushes.Black, xPos, yPos)
+                g.DrawString(Label1.Text, fontTitle, Brushes.Black, xPos, yPos)
             End If
         Else
             g.DrawString("Dati aziendali non disponibili.", fontTitle, Brushes.Black, xPos, 70)

@@ -190,9 +190,8 @@ Public Class incassi_Settimana
             End If
             If Not e.HasMorePages Then
                 ' The printed total is the label text set during loading, not a sum of the grid rows.
-                Dim totaleText As String = Label1.Text
                 y += lineHeight
-                g.DrawString(totaleText, fontTabella, Brushes.Black, x, y)
+                g.DrawString(Label1.Text, fontTabella, Brushes.Black, x, y)
             End If
         Else
             g.DrawString("Dati aziendali non disponibili.", fontTabella, Brushes.Black, x, 70)

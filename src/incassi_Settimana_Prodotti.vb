@@ -203,11 +203,9 @@ Public Class incassi_Settimana_Prodotti
             If Not e.HasMorePages Then
                 ' The printed total is whatever text the load last put in Label1. If the load
                 ' failed, the designer text prints instead.
-                Dim T_incasso As String = Label1.Text
-
                 y = y + lineHeight
 
-                g.DrawString(T_incasso, fontBold, Brushes.Black, x, y)
+                g.DrawString(Label1.Text, fontBold, Brushes.Black, x, y)
             End If
         Else
             ' With no company entry, only this message prints and the sales table is skipped.

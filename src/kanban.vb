@@ -470,8 +470,7 @@ Public Class kanban
     Private Function GenerateAlphanumericId() As String
         Dim chars As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789"
         Dim rng As New Random()
-        Dim id As New String(Enumerable.Repeat(chars, 6).Select(Function(s) s(rng.Next(s.Length))).ToArray())
-        Return id
+        Return New String(Enumerable.Repeat(chars, 6).Select(Function(s) s(rng.Next(s.Length))).ToArray())
     End Function
 
     ''' <summary>

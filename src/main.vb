@@ -179,14 +179,12 @@ Public Class main
                 ' A record missing its name, score or phone is left out entirely, even if its
                 ' score is in range.
                 If Not String.IsNullOrEmpty(cliente.NOMINATIVO) AndAlso Not String.IsNullOrEmpty(cliente.PUNTEGGIO) AndAlso Not String.IsNullOrEmpty(cliente.TELEFONO) Then
-                    Dim punteggioString As String = cliente.PUNTEGGIO
-                    Dim telefonoString As String = cliente.TELEFONO
                     Dim punteggio As Integer
 
                     ' A score that is not an integer is skipped. Written back through ToString,
                     ' "007" shows as "7".
-                    If Integer.TryParse(punteggioString, punteggio) AndAlso punteggio >= minScore AndAlso punteggio <= maxScore Then
-                        ListView2.Items.Add(New ListViewItem(New String() {cliente.NOMINATIVO, punteggio.ToString(), telefonoString}))
+                    If Integer.TryParse(cliente.PUNTEGGIO, punteggio) AndAlso punteggio >= minScore AndAlso punteggio <= maxScore Then
+                        ListView2.Items.Add(New ListViewItem(New String() {cliente.NOMINATIVO, punteggio.ToString(), cliente.TELEFONO}))
                     End If
 
                 End If

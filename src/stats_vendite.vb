@@ -130,10 +130,10 @@ Public Class stats_vendite
             If IO.File.Exists(filePath) Then
                 Dim json As String = IO.File.ReadAllText(filePath)
                 Dim serializer As New JavaScriptSerializer()
-                Dim vendite As List(Of prisaRex.Vendita) = serializer.Deserialize(Of List(Of prisaRex.Vendita))(json)
+                Dim vendite As List(Of Vendita) = serializer.Deserialize(Of List(Of Vendita))(json)
 
                 ' Filtra per cliente selezionato
-                For Each v As prisaRex.Vendita In vendite
+                For Each v As Vendita In vendite
                     ' ComboBox1 holds whole Client objects, not plain names. A sale matches only
                     ' when the selected item's ToString() text equals the CLIENTE string stored in
                     ' the sale.
@@ -206,10 +206,10 @@ Public Class stats_vendite
             If IO.File.Exists(filePath) Then
                 Dim json As String = IO.File.ReadAllText(filePath)
                 Dim serializer As New JavaScriptSerializer()
-                Dim vendite As List(Of prisaRex.Vendita) = serializer.Deserialize(Of List(Of prisaRex.Vendita))(json)
+                Dim vendite As List(Of Vendita) = serializer.Deserialize(Of List(Of Vendita))(json)
 
                 ' Filtra per operatrice selezionata
-                For Each v As prisaRex.Vendita In vendite
+                For Each v As Vendita In vendite
                     Dim nomeOperatrice As String = v.OPERATRICE
                     If nomeOperatrice = ComboBox2.SelectedItem.ToString() Then
                         Dim ora = TimeSpan.Parse(v.ORA).ToString("hh\:mm")
@@ -264,10 +264,10 @@ Public Class stats_vendite
             If IO.File.Exists(filePath) Then
                 Dim json As String = IO.File.ReadAllText(filePath)
                 Dim serializer As New JavaScriptSerializer()
-                Dim vendite As List(Of prisaRex.Vendita) = serializer.Deserialize(Of List(Of prisaRex.Vendita))(json)
+                Dim vendite As List(Of Vendita) = serializer.Deserialize(Of List(Of Vendita))(json)
 
                 ' Filtra per trattamento selezionato
-                For Each v As prisaRex.Vendita In vendite
+                For Each v As Vendita In vendite
                     Dim nomeTrattamento As String = v.TRATTAMENTO
                     If nomeTrattamento = ComboBox3.SelectedItem.ToString() Then
                         ' Only the treatment and package views re-format DATA into the current
@@ -325,10 +325,10 @@ Public Class stats_vendite
             If IO.File.Exists(filePath) Then
                 Dim json As String = IO.File.ReadAllText(filePath)
                 Dim serializer As New JavaScriptSerializer()
-                Dim vendite As List(Of prisaRex.Vendita) = serializer.Deserialize(Of List(Of prisaRex.Vendita))(json)
+                Dim vendite As List(Of Vendita) = serializer.Deserialize(Of List(Of Vendita))(json)
 
                 ' Filtra per pacchetto selezionato
-                For Each v As prisaRex.Vendita In vendite
+                For Each v As Vendita In vendite
                     Dim nomePacchetto As String = v.PACCHETTO
                     If nomePacchetto = ComboBox4.SelectedItem.ToString() Then
                         Dim data = DateTime.Parse(v.DATA)
